@@ -1,0 +1,74 @@
+Partial Class frmMain
+    Inherits System.Windows.Forms.Form
+
+#Region "Windows Form Designer generated code "
+    Friend WithEvents tbMain As System.Windows.Forms.TabControl
+    Friend WithEvents TabPage1 As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage2 As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage3 As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage4 As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage5 As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage6 As System.Windows.Forms.TabPage
+    Friend WithEvents sideview As System.Windows.Forms.TreeView
+    Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
+    Friend WithEvents RTFbox As System.Windows.Forms.RichTextBox
+    Friend WithEvents Button10 As System.Windows.Forms.Button
+    Friend WithEvents Button9 As System.Windows.Forms.Button
+    Friend WithEvents Button11 As System.Windows.Forms.Button
+    Friend WithEvents StatusStrip1 As System.Windows.Forms.StatusStrip
+    Friend WithEvents ToolStripStatusLabel1 As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents ToolStripStatusLabel4 As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents chkWhole As System.Windows.Forms.CheckBox
+    Friend WithEvents chkCase As System.Windows.Forms.CheckBox
+    Friend WithEvents Button14 As System.Windows.Forms.Button
+    Friend WithEvents Button2 As System.Windows.Forms.Button
+    Friend WithEvents btnGo As System.Windows.Forms.Button
+    Friend WithEvents txtSuraBox As System.Windows.Forms.ComboBox
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents chkSScope As System.Windows.Forms.ComboBox
+    Friend WithEvents rtfProclamation As System.Windows.Forms.RichTextBox
+    Friend WithEvents btnPNext As System.Windows.Forms.Button
+    Friend WithEvents btnPPre As System.Windows.Forms.Button
+    Friend WithEvents chkIgnoreSpec As System.Windows.Forms.CheckBox
+    Friend WithEvents rtfGlossary As System.Windows.Forms.RichTextBox
+    Friend WithEvents wbIntroduction As System.Windows.Forms.WebBrowser
+    Friend WithEvents btnIntroFind As System.Windows.Forms.Button
+    Friend WithEvents btnAppFind As System.Windows.Forms.Button
+    Friend WithEvents wbApp As System.Windows.Forms.WebBrowser
+    Friend WithEvents GroupBox4 As System.Windows.Forms.GroupBox
+    Friend WithEvents cmbApp As System.Windows.Forms.ComboBox
+    Friend WithEvents rtfIndex As System.Windows.Forms.RichTextBox
+    Friend WithEvents Button5 As System.Windows.Forms.Button
+    Friend WithEvents Button4 As System.Windows.Forms.Button
+    Friend WithEvents Button3 As System.Windows.Forms.Button
+    Friend WithEvents Button6 As System.Windows.Forms.Button
+    Friend WithEvents sfd1 As System.Windows.Forms.SaveFileDialog
+    Friend WithEvents lbl_warning As System.Windows.Forms.Label
+    Friend WithEvents btnGlosSearch As System.Windows.Forms.Button
+    Friend WithEvents txtGlosSearch As System.Windows.Forms.TextBox
+    Friend WithEvents Button7 As System.Windows.Forms.Button
+    Friend WithEvents txtIndexSearch As System.Windows.Forms.TextBox
+    Friend WithEvents btnAppSearch As System.Windows.Forms.Button
+    Friend WithEvents AppSideView As System.Windows.Forms.TreeView
+    Friend WithEvents lblsum As System.Windows.Forms.Label
+    Friend WithEvents lbloccurs As System.Windows.Forms.Label
+    Friend WithEvents TabPage8 As System.Windows.Forms.TabPage
+    Friend WithEvents GroupBox3 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents TabPage9 As System.Windows.Forms.TabPage
+    Friend WithEvents wbTutorial As System.Windows.Forms.WebBrowser
+    Friend WithEvents txtAppSearch As System.Windows.Forms.TextBox
+    Friend WithEvents popupQRTF As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents SelectAllTextToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CopyWithFormattingToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CopyUnformattedToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents JumpToVerseToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SearchSelectedWordPhraseInQuranToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents GetDictionaryMeaningFromToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
+#End Region
+End Class

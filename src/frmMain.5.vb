@@ -1,0 +1,379 @@
+Imports System.Text.RegularExpressions
+Imports System.Media
+Imports Microsoft.Win32
+
+Partial Public Class frmMain
+    Inherits System.Windows.Forms.Form
+
+    Sub seperatevals(ByVal txtSuraBox As String)
+        Dim i, j, temp_pos As Integer
+        Dim stxtSuraBox As String
+        Dim sur1, ver1, sur2, ver2 As Integer
+
+        ' Cleared first so callers see an empty result when the reference does not parse.
+        temp_rtf = ""
+
+        If InStr(txtSuraBox, ":") <> 0 Then
+            If InStr(txtSuraBox, "-") <> 0 Then
+                If CountCharacter(txtSuraBox, ":") = 2 Then
+                    temp_pos = InStr(txtSuraBox, ":")
+                    ' Val reads only the leading digits, so a length that runs past the number
+                    ' still yields just the sura, e.g. "2:" gives 2.
+                    sur1 = Val(Mid(txtSuraBox, 1, temp_pos))
+                    j = InStr(txtSuraBox, "-")
+                    i = InStr(j + 1, txtSuraBox, ":")
+                    ' The length j reaches past the hyphen, but Val stops parsing at it.
+                    ver1 = Val(Mid(txtSuraBox, temp_pos + 1, j))
+                    sur2 = Val(Mid(txtSuraBox, j + 1, i))
+                    ver2 = Val(Mid(txtSuraBox, i + 1))
+                Else
+                    temp_pos = InStr(txtSuraBox, ":")
+                    sur1 = Val(Mid(txtSuraBox, 1, temp_pos))
+                    i = InStr(txtSuraBox, "-")
+                    ver1 = Val(Mid(txtSuraBox, temp_pos + 1, i))
+                    sur2 = sur1
+                    ver2 = Val(Mid(txtSuraBox, i + 1))
+                End If
+
+                ' Val returns 0 for missing or non-numeric parts, so zero marks an unparsed field;
+                ' if only the start parsed, a single verse is fetched instead.
+                If sur1 <> 0 And sur2 <> 0 And ver1 <> 0 And ver2 <> 0 Then
+                    ' Each verse is encoded as sura*1000+verse so a range crossing suras is one
+                    ' numeric comparison, e.g. 2:255-3:5 covers 2255 to 3005; this holds only
+                    ' while verse numbers stay below 1000.
+                    SqlCom.Open("Select Sura,Verse,Words from AEVQSch where ((sura*1000)+verse) >= " & (sur1 * 1000) + ver1 & " and ((sura*1000)+verse) <= " & (sur2 * 1000) + ver2 & " order by sura, verse", sqlCon, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
+                    Do Until SqlCom.EOF
+                        temp_rtf = temp_rtf & SqlCom.Fields("Words").Value
+                        temp_rtf = temp_rtf & vbCrLf
+
+                        SqlCom.MoveNext()
+                    Loop
+                    SqlCom.Close()
+                ElseIf sur1 <> 0 And ver1 <> 0 Then
+                    SqlCom.Open("Select Sura,Verse,Words from AEVQSch where sura = " & sur1 & " and verse = " & ver1 & " order by sura, verse", sqlCon, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
+                    temp_rtf = SqlCom.Fields("Words").Value
+                    SqlCom.Close()
+                End If
+            ElseIf InStr(txtSuraBox, ",") <> 0 Then
+                temp_pos = InStr(txtSuraBox, ":")
+                sur1 = Val(Mid(txtSuraBox, 1, temp_pos))
+                stxtSuraBox = Mid(txtSuraBox, temp_pos + 1)
+
+                ' Only digits, whitespace and commas may pass, because the list goes into the IN
+                ' clause as typed, e.g. "2:1, 5,7".
+                If sur1 <> 0 And stxtSuraBox <> "" And Regex.IsMatch(stxtSuraBox, "^[\d\s,]+$") Then
+                    SqlCom.Open("Select Sura,Verse,Words from AEVQSch where sura = " & sur1 & " and verse in (" & stxtSuraBox & ") order by sura, verse", sqlCon, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
+                    Do Until SqlCom.EOF
+                        temp_rtf = temp_rtf & SqlCom.Fields("Words").Value
+                        temp_rtf = temp_rtf & vbCrLf
+
+                        SqlCom.MoveNext()
+                    Loop
+                    SqlCom.Close()
+                End If
+            Else
+                sur1 = Val(Mid(txtSuraBox, 1, InStr(txtSuraBox, ":")))
+                ver1 = Val(Mid(txtSuraBox, InStr(txtSuraBox, ":") + 1))
+
+                If sur1 <> 0 And ver1 <> 0 Then
+                    SqlCom.Open("Select Sura,Verse,Words from AEVQSch where sura = " & sur1 & " and verse = " & ver1 & " order by sura, verse", sqlCon, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
+                    temp_rtf = SqlCom.Fields("Words").Value
+                    SqlCom.Close()
+                End If
+            End If
+        End If
+    End Sub
+
+    Function GetWordUnderMouse(ByRef Rtf As RichTextBox, ByVal X As Integer, ByVal Y As Integer) As String
+        ' Errors are ignored and execution continues; the result starts as Nothing so an early
+        ' failure leaves that value.
+        On Error Resume Next
+        Dim Pt As Point : Pt.X = X : Pt.Y = Y
+        Dim Text As String, OldWord As String
+        Dim CharIndex As Integer, StrLen As Integer, i As Integer, EndChar As Integer, StartChar As Integer
+
+        GetWordUnderMouse = Nothing
+
+        With Rtf
+            StrLen = Len(.Text)
+            Text = .Text
+            CharIndex = Rtf.GetCharIndexFromPosition(Pt)
+            If CharIndex > 0 Then
+                For i = CharIndex To 1 Step -1
+                    OldWord = Mid(Text, i, 1)
+                    ' Scans left to a separator; reaching the first character returns Nothing, so
+                    ' a word at the very start of the text is not reported.
+                    If OldWord = " " Or OldWord = vbCr Or i = 1 Or OldWord = Chr(10) Or OldWord = ";" Or OldWord = "." Then
+                        If i = 1 Then Exit Function
+                        ' After vbCr the word starts two characters on, past the CR LF pair; other
+                        ' separators stay in and are trimmed or stripped by the caller.
+                        If OldWord = vbCr Then StartChar = i + 2 Else StartChar = i
+                        Exit For
+                    End If
+                Next
+
+                For i = CharIndex To StrLen
+                    If Mid(Text, i, 1) = " " Or Mid(Text, i, 1) = vbCr Or i = StrLen Or Mid(Text, i, 1) = Chr(10) Or Mid(Text, i, 1) = ";" Or Mid(Text, i, 1) = "." Then
+                        EndChar = i + 1
+                        Exit For
+                    End If
+                Next
+
+                If EndChar >= StartChar Then
+                    GetWordUnderMouse = Trim(Mid(Text, StartChar, EndChar - StartChar))
+                Else
+                    GetWordUnderMouse = ""
+                End If
+            End If
+        End With
+    End Function
+
+    Sub QSuraChanged()
+        Dim j, i As Integer
+        LstSuggest.Visible = False
+
+        j = txtSuraBox.SelectionStart
+
+        If j = 0 Then
+            If txtSuraBox.Text = "" Then
+                SearchStr = ""
+                j = 0 : i = 0
+                LstSuggest.Items.Clear()
+            End If
+            Exit Sub
+        End If
+
+        ' Walks left from the caret to the previous space, then right to the next one, to isolate
+        ' the word being typed.
+        Do While j > 1
+            If Mid(txtSuraBox.Text, j, 1) = " " Then
+                GoTo stop_at_first_space
+            Else
+                j = j - 1
+            End If
+        Loop
+
+stop_at_first_space:
+        i = j + 1
+
+        Do While i <= Len(txtSuraBox.Text)
+            If Mid(txtSuraBox.Text, i, 1) = " " Then Exit Do
+            i = i + 1
+        Loop
+
+        If j > 0 And (i - j) > 0 Then
+            SearchStr = Trim(Mid(txtSuraBox.Text, j, i - j))
+        End If
+
+        If SearchStr = "" Then
+            LstSuggest.Items.Clear()
+        Else
+            doLookup(SearchStr)
+        End If
+
+        If LstSuggest.Items.Count > 0 Then LstSuggest.Visible = True
+    End Sub
+
+    Sub doLookup(ByVal input As String)
+        LstSuggest.Items.Clear()
+
+        Dim Cnt1, Cnt3 As Integer
+        Dim STR1 As String
+
+        Cnt1 = 0
+        Do While Cnt1 < LstQWords.Items.Count
+            STR1 = LstQWords.Items.Item(Cnt1)
+            ' The first pass tests item 0 directly; later passes test the item FindString just
+            ' returned.
+            If STR1.StartsWith(input, System.StringComparison.CurrentCultureIgnoreCase) Then LstSuggest.Items.Add(STR1)
+            ' FindString searches after index Cnt1 and wraps to the top, so the loop ends once the
+            ' returned index stops growing (wrap-around, or -1 for no match).
+            Cnt1 = LstQWords.FindString(input, Cnt1)
+
+            If Cnt1 > Cnt3 Then
+                Cnt3 = Cnt1
+            Else
+                Exit Do
+            End If
+        Loop
+    End Sub
+
+    Private Sub LstSuggest_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+        ' Keeps the list open while focus moves back to the sura box.
+        If Not txtSuraBox.ContainsFocus Then LstSuggest.Visible = False
+    End Sub
+
+    Private Sub TabPage4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TabPage4.Click
+        If LstSuggest.Visible = True Then LstSuggest.Visible = False
+    End Sub
+
+    Private Sub AddGenericEventHandler()
+
+        ' Attach GenericClickHandler to the Click event of the controls, except the suggestion list and the sura box
+        For Each c As Control In Me.tbMain.Controls
+            ' Clicking any other control hides the suggestions; only direct children of these
+            ' containers are wired.
+            If c.Name <> "LstSuggest" And c.Name <> "txtSuraBox" Then
+                AddHandler c.Click, AddressOf GenericClickHandler
+            End If
+        Next
+
+        For Each c As Control In Me.TabPage4.Controls
+            If c.Name <> "LstSuggest" And c.Name <> "txtSuraBox" Then
+                AddHandler c.Click, AddressOf GenericClickHandler
+            End If
+        Next
+
+        For Each c As Control In Me.GroupBox1.Controls
+            If c.Name <> "LstSuggest" And c.Name <> "txtSuraBox" Then
+                AddHandler c.Click, AddressOf GenericClickHandler
+            End If
+        Next
+
+        For Each c As Control In Me.GroupBox2.Controls
+            If c.Name <> "LstSuggest" And c.Name <> "txtSuraBox" Then
+                AddHandler c.Click, AddressOf GenericClickHandler
+            End If
+        Next
+
+    End Sub
+
+    Sub GenericClickHandler(ByVal sender As Object, ByVal e As EventArgs)
+        If LstSuggest.Visible = True Then LstSuggest.Visible = False
+    End Sub
+
+    Private Sub LstSuggest_SelectedValueChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+        ' Replaces the last Len(SearchStr) characters, so the word being completed must be at the
+        ' end of the box; the count suffix is dropped, e.g. "mercy (around 12 occurrence)" becomes
+        ' "mercy".
+        txtSuraBox.Text = Mid(txtSuraBox.Text, 1, Len(txtSuraBox.Text) - Len(SearchStr)) & Regex.Replace(LstSuggest.SelectedItem, " \(around .* occurrence\)", "")
+        LstSuggest.Visible = False
+        txtSuraBox.Focus()
+        txtSuraBox.SelectionStart = txtSuraBox.Text.Length
+    End Sub
+
+    Private Sub txtAppSearch_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtAppSearch.TextChanged
+        Dim al As Integer
+        al = InStr(txtAppSearch.Text, "(around ")
+        If al > 0 Then
+            ' Assigning Text here raises TextChanged again; that second pass finds no "(around "
+            ' and stops.
+            txtAppSearch.Text = Regex.Replace(txtAppSearch.Text, " \(around .* occurrence\)", "")
+            txtAppSearch.SelectionStart = 0
+        End If
+    End Sub
+
+    Private Sub rtfIndex_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles rtfIndex.MouseMove
+        sTip = GetWordUnderMouse(rtfIndex, e.X, e.Y)
+
+        If sTip <> "" Then
+            If InStr(Mid(sTip, 1, Len(sTip) - 1), vbLf) = 0 And Len(sTip) > 1 And sTip <> Nothing Then
+                sTip = Replace(sTip, vbLf, "")
+                ' Keeps only digits, colons, commas and hyphens (carets too, as they sit in the
+                ' class), so "(2:255)." becomes "2:255".
+                sTip = Regex.Replace(sTip, "([^\d^:^,^-]*)", "")
+                ' Skips the query while the pointer stays on the same reference, since MouseMove
+                ' fires on every small move.
+                If psTip <> sTip And InStr(sTip, ":") > 0 Then
+                    seperatevals(sTip)
+                    ToolTip1.SetToolTip(rtfIndex, "Quran: " & vbCrLf & temp_rtf)
+                End If
+            Else
+                ToolTip1.SetToolTip(rtfIndex, "")
+            End If
+        Else
+            ToolTip1.SetToolTip(rtfIndex, "")
+        End If
+        psTip = sTip
+    End Sub
+
+    Private Sub rtfIndex_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles rtfIndex.TextChanged
+    End Sub
+
+    Private Sub btnVoice_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+
+        ' Speak flag 2 purges queued speech, so speaking "." cancels any reading in progress, both
+        ' before starting and when stopping.
+        SAPI.Speak(".", 2)
+
+        If btnVoice.Text = "Auto Read Verse" Then
+            read_option = 2
+            btnVoice.Text = "Stop Reading"
+
+            ' Asterisks are blanked and line feeds and "]" become sentence breaks so the voice
+            ' pauses between verses; flag 1 speaks asynchronously so the form stays responsive.
+            speaktext = Replace(Replace(Replace(Replace(RTFbox.Text, "*", " "), ":", " : "), vbLf, ". "), "]", "]. ")
+            SAPI.Speak(speaktext, 1)
+        Else
+            read_option = 0
+            btnVoice.Text = "Auto Read Verse"
+        End If
+
+    End Sub
+
+    Sub initVoice()
+        ' A missing speech engine does not raise here; voice_enable then gates RTFspeak.
+        On Error Resume Next
+        SAPI = CreateObject("SAPI.spvoice")
+        If IsReference(SAPI) Then voice_enable = True Else voice_enable = False
+    End Sub
+
+    Private Sub RTFbox_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles RTFbox.TextChanged
+
+    End Sub
+
+    Sub RTFspeak()
+        ' read_option 2 rereads on every call; 1 reads once and then resets to 0.
+        If voice_enable = True And (read_option = 2 Or read_option = 1) Then
+            SAPI.Speak(".", 2)
+
+            If read_option = 2 Then
+
+                speaktext = Replace(Replace(Replace(Replace(RTFbox.Text, "*", " "), ":", " : "), vbLf, ". "), "]", "]. ")
+                SAPI.Speak(speaktext, 1)
+
+            End If
+
+            If read_option = 1 Then
+                read_option = 0
+            End If
+
+        End If
+
+    End Sub
+
+    Private Sub cmbHColor_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Exit Sub
+    End Sub
+
+    Private Sub Button16_Click_2(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        frmMyNotes.Show()
+
+        ' Only nodes that look like a reference or a sura heading are passed to the notes form,
+        ' which then loads them through its button handler.
+        If InStr(sideview.SelectedNode.Text, ":") > 0 Or InStr(sideview.SelectedNode.Text, "Sura") > 0 Then
+            frmMyNotes.txtLocation.Text = sideview.SelectedNode.Text
+            frmMyNotes.Button2_Click(sender, e)
+        End If
+    End Sub
+
+    Private Sub TabPage7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+
+    End Sub
+
+    Private Sub txtNoOfVerses_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        ' Val gives 0 for non-numeric text such as "abc", so that is rejected like an empty box,
+        ' and focus is sent back.
+        If Trim(txtNoOfVerses.Text) = "" Or Trim(Val(txtNoOfVerses.Text)) = "0" Then
+            MsgBox("Please enter valid number in the No. of Verses box", MsgBoxStyle.Information)
+            txtNoOfVerses.Focus()
+        End If
+    End Sub
+
+    Private Sub txtInterBLines_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        If Trim(txtInterBLines.Text) = "" Or Trim(Val(txtInterBLines.Text)) = "0" Then
+            MsgBox("Please enter valid number in the No. of Blank Lines between Verses box", MsgBoxStyle.Information)
+            txtInterBLines.Focus()
+        End If
+    End Sub
+End Class
