@@ -17,8 +17,52 @@ Partial Public Class frmMain
     Private Sub sideview_AfterCheck(ByVal sender As Object, ByVal e As System.Windows.Forms.TreeViewEventArgs) Handles sideview.AfterCheck
         HandleChildNodeCheckedState(e.Node)
     End Sub
+
+    ''' <summary>
+    ''' Ticking or clearing a node does the same to its children; each child's AfterCheck passes
+    ''' it on to its own children.
+    ''' </summary>
+    Private Sub HandleChildNodeCheckedState(ByVal treeNode As TreeNode)
+        For Each node As TreeNode In treeNode.Nodes
+            node.Checked = treeNode.Checked
+        Next
+    End Sub
 #End Region
 #Region "Main events for all operations"
+    Private Sub frmMain_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+        establishConnection()
+        ' A node "Sura N" for each sura, holding a node "N:V" for each verse; key and text are the
+        ' same, as go_click looks them up by key.
+        Dim sura As String
+        recset.Open("Select sura, verse from AEVQ order by sura, verse", dbh)
+        While Not recset.EOF
+            sura = "Sura " & recset.Fields("sura").Value
+            If sideview.Nodes(sura) Is Nothing Then sideview.Nodes.Add(sura, sura)
+            sideview.Nodes(sura).Nodes.Add(recset.Fields("sura").Value & ":" & recset.Fields("verse").Value, recset.Fields("sura").Value & ":" & recset.Fields("verse").Value)
+            recset.MoveNext()
+        End While
+        recset.Close()
+        sideview.Nodes.Add("Search", "Search")
+        LoadSettings()
+        FillSearchResult()
+        AdvFillSearchResult()
+        initVoice()
+        AddGenericEventHandler()
+        ListDir(Application.StartupPath & "\Files\Numbers", "*.txt")
+        ShowProclamation()
+        ' Opens on the bookmarked verse, else on Sura 1, as the tree would select it when it first
+        ' takes the focus.
+        Dim bookmark As String = GetSetting(Application.ProductName, "Settings", "Bookmark", "")
+        sideview.SelectedNode = If(bookmark = "", sideview.Nodes("Sura 1"), sideview.Nodes("Sura " & Val(bookmark)).Nodes(bookmark))
+    End Sub
+
+    ''' <summary>
+    ''' The hidden splash screen is the application's main form, so closing it ends the program.
+    ''' </summary>
+    Private Sub frmMain_FormClosed(ByVal sender As Object, ByVal e As FormClosedEventArgs) Handles Me.FormClosed
+        SplashScreen.Close()
+    End Sub
+
     Private Sub sideview_AfterSelect(ByVal sender As Object, ByVal e As System.Windows.Forms.TreeViewEventArgs) Handles sideview.AfterSelect
         On Error GoTo err_gen
         ' Any node not starting with "Sura" or "Search" is read as "sura:verse" text; "Search"

@@ -519,4 +519,89 @@ Partial Public Class frmMain
 
     End Sub
 
+    ''' <summary>
+    ''' Shows every ticked verse node of the tree, in tree order, as sideview_AfterSelect shows a
+    ''' verse.
+    ''' </summary>
+    Private Sub CallRecursive(ByVal aTreeView As TreeView)
+        CallRecursive(aTreeView.Nodes)
+    End Sub
+
+    Private Sub CallRecursive(ByVal nodes As TreeNodeCollection)
+        Dim verse As New ADODB.Command
+        verse.ActiveConnection = dbh
+        verse.CommandText = "Select Words from AEVQ where sura = ? and verse = ?"
+        For Each node As TreeNode In nodes
+            If node.Checked And InStr(node.Text, ":") > 0 Then
+                Dim rs As ADODB.Recordset = verse.Execute(, New Object() {Val(node.Text), Val(Mid(node.Text, InStr(node.Text, ":") + 1))})
+                If Not rs.EOF Then
+                    temp_rtf = Replace(rs.Fields("Words").Value, "Times New Roman", cmbFontName.Text)
+                    temp_rtf = Replace(temp_rtf, "\fs24", "\fs" & Val(txtVerseSize.Text) * 2)
+                    temp_rtf = Replace(temp_rtf, "\fs21", "\fs" & Val(txtVerseSize.Text) * 2)
+                    temp_rtf = Replace(temp_rtf, "\fs17", "\fs" & Val(txtFNSize.Text) * 2)
+                    temp_rtf = Replace(temp_rtf, "\fs20", "\fs" & Val(txtFNSize.Text) * 2)
+                    RTFbox.SelectedRtf = temp_rtf
+                    For setlmargin = lmargin To 2 Step -1
+                        RTFbox.SelectedText = vbCrLf
+                    Next
+                End If
+            End If
+            CallRecursive(node.Nodes)
+        Next
+    End Sub
+
+    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
+        If sideview.SelectedNode IsNot Nothing AndAlso InStr(sideview.SelectedNode.Text, ":") > 0 Then
+            SaveSetting(Application.ProductName, "Settings", "Bookmark", sideview.SelectedNode.Text)
+        End If
+    End Sub
+
+    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
+        Randomize()
+        ' The last node is "Search", so only the sura nodes before it are drawn from.
+        Dim sura As TreeNode = sideview.Nodes(CInt(Int(Rnd() * (sideview.Nodes.Count - 1))))
+        random_num = Int(Rnd() * sura.Nodes.Count)
+        sideview.SelectedNode = sura.Nodes(random_num)
+    End Sub
+
+    Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
+        If sfd1.ShowDialog() = DialogResult.OK Then RTFbox.SaveFile(sfd1.FileName)
+    End Sub
+
+    Private Sub Button6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button6.Click
+        ReDim highlight_words(0)
+        RTFbox.Rtf = Regex.Replace(RTFbox.Rtf, "\\highlight\d+ ?", "")
+    End Sub
+
+    Private Sub SelectAllTextToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SelectAllTextToolStripMenuItem.Click
+        RTFbox.SelectAll()
+    End Sub
+
+    Private Sub CopyWithFormattingToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CopyWithFormattingToolStripMenuItem.Click
+        RTFbox.Copy()
+    End Sub
+
+    Private Sub ToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem1.Click
+        RTFbox.SelectAll()
+        RTFbox.Copy()
+    End Sub
+
+    Private Sub CopyUnformattedToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CopyUnformattedToolStripMenuItem.Click
+        Clipboard.SetText(RTFbox.SelectedText)
+    End Sub
+
+    Private Sub ToolStripMenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem2.Click
+        Clipboard.SetText(RTFbox.Text)
+    End Sub
+
+    Private Sub JumpToVerseToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles JumpToVerseToolStripMenuItem.Click
+        ' Only the reference is kept, so a selected "[2:3]" jumps to 2:3.
+        txtSuraBox.Text = Regex.Replace(RTFbox.SelectedText, "([^\d^:^,^-]*)", "")
+        Call Button1_Click(sender, e)
+    End Sub
+
+    Private Sub GetDictionaryMeaningFromToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GetDictionaryMeaningFromToolStripMenuItem.Click
+        System.Diagnostics.Process.Start("https://www.merriam-webster.com/dictionary/" & Trim(RTFbox.SelectedText))
+    End Sub
+
 End Class

@@ -20,6 +20,45 @@ Partial Public Class frmMain
         SaveSetting(Application.ProductName, "Settings", "SApply4.1", "Yes")
     End Sub
 
+    ''' <summary>
+    ''' Shows the saved settings in their controls and applies them; a first start writes the
+    ''' defaults first.
+    ''' </summary>
+    Sub LoadSettings()
+        If GetSetting(Application.ProductName, "Settings", "SApply4.1", "") <> "Yes" Then RestoreDefault()
+        imgColor.BackColor = Color.FromArgb(GetSetting(Application.ProductName, "Settings", "AppBackground"))
+        cmbFontName.Text = GetSetting(Application.ProductName, "Settings", "FontName")
+        txtVerseSize.Text = GetSetting(Application.ProductName, "Settings", "VerseSize")
+        txtFNSize.Text = GetSetting(Application.ProductName, "Settings", "FNSize")
+        txtNotesSize.Text = GetSetting(Application.ProductName, "Settings", "NotesSize")
+        cmbHColor.Text = GetSetting(Application.ProductName, "Settings", "HighlightColor")
+        txtNoOfVerses.Text = GetSetting(Application.ProductName, "Settings", "NoOfVerses")
+        txtInterBLines.Text = GetSetting(Application.ProductName, "Settings", "InterBLines")
+        txtIntraBLines.Text = GetSetting(Application.ProductName, "Settings", "IntraBLines")
+        ToggleFN.Checked = GetSetting(Application.ProductName, "Settings", "ToggleFN")
+        Subtitle1Line.Checked = GetSetting(Application.ProductName, "Settings", "Subtitle1Line")
+        ApplySettings()
+    End Sub
+
+    Private Sub cmdSApply_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSApply.Click
+        SaveSetting(Application.ProductName, "Settings", "AppBackground", imgColor.BackColor.ToArgb())
+        SaveSetting(Application.ProductName, "Settings", "FontName", cmbFontName.Text)
+        SaveSetting(Application.ProductName, "Settings", "VerseSize", txtVerseSize.Text)
+        SaveSetting(Application.ProductName, "Settings", "FNSize", txtFNSize.Text)
+        SaveSetting(Application.ProductName, "Settings", "NotesSize", txtNotesSize.Text)
+        SaveSetting(Application.ProductName, "Settings", "HighlightColor", cmbHColor.Text)
+        SaveSetting(Application.ProductName, "Settings", "NoOfVerses", txtNoOfVerses.Text)
+        SaveSetting(Application.ProductName, "Settings", "InterBLines", txtInterBLines.Text)
+        SaveSetting(Application.ProductName, "Settings", "IntraBLines", txtIntraBLines.Text)
+        SaveSetting(Application.ProductName, "Settings", "ToggleFN", ToggleFN.Checked)
+        SaveSetting(Application.ProductName, "Settings", "Subtitle1Line", Subtitle1Line.Checked)
+        ApplySettings()
+    End Sub
+
+    Private Sub Button12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button12.Click
+        If dlgColor.ShowDialog() = DialogResult.OK Then imgColor.BackColor = dlgColor.Color
+    End Sub
+
     Sub setColor()
         Me.BackColor = imgColor.BackColor
         TabPage1.BackColor = imgColor.BackColor
@@ -43,7 +82,7 @@ Partial Public Class frmMain
     Private Sub wbConcord_DocumentCompleted(ByVal sender As System.Object, ByVal e As System.Windows.Forms.WebBrowserDocumentCompletedEventArgs)
     End Sub
 
-    Private Sub cmbConcordance_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmbConcordance_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbConcordance.SelectedIndexChanged
         ' Only the first three entries have a matching page, named after the entry text.
         If cmbConcordance.SelectedIndex >= 0 And cmbConcordance.SelectedIndex < 3 Then
             wbConcord.Navigate(Application.StartupPath & "\Files\Concordance\" & cmbConcordance.Text & ".htm")
@@ -51,7 +90,7 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub Button1_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button1_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         ' The defaults are written first and then read back, so the screen shows the restored
         ' values.
         RestoreDefault()
@@ -70,17 +109,17 @@ Partial Public Class frmMain
         Next
     End Sub
 
-    Private Sub lstNumDiv_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub lstNumDiv_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstNumDiv.SelectedIndexChanged
         ' The selected name is looked up in the Files\Numbers folder under the program folder.
         rtfNum.LoadFile(Application.StartupPath & "\Files\Numbers\" & lstNumDiv.SelectedItem, RichTextBoxStreamType.PlainText)
 
     End Sub
 
-    Private Sub Button8_Click_2(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button8_Click_2(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button8.Click
         System.Diagnostics.Process.Start(Application.StartupPath & "\Files\Numbers.htm")
     End Sub
 
-    Private Sub Button13_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button13_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button13.Click
         Dim K1, K2 As Object
         Dim NumDiv As New RichTextBox
         rtfRes1.Clear()
@@ -157,7 +196,7 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub Button16_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button16_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClearNumDiv.Click
         clearNumDiv()
     End Sub
     Sub clearNumDiv()
@@ -166,7 +205,7 @@ Partial Public Class frmMain
         rtfRes2.Clear()
     End Sub
 
-    Private Sub Button15_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button15_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button15.Click
         ' Errors are skipped from here on, so an empty or non-numeric divisor entry leaves Divisor
         ' at 0, which the next check turns into 19.
         On Error Resume Next
@@ -181,7 +220,7 @@ Partial Public Class frmMain
         If Divisor = 0 Then
             MsgBox("Nothing entered. So assuming the divisor as 19."): Divisor = 19
         End If
-        If rtfNum.Text = "" Or Trim(Str(Divisor)) = "" Or Trim(Str(Divisor)) = "0" Then
+        If rtfNum.Text = "" Or Trim(Conversion.Str(Divisor)) = "" Or Trim(Conversion.Str(Divisor)) = "0" Then
             MsgBox("Please enter a valid number", MsgBoxStyle.Information)
             Exit Sub
         End If

@@ -105,9 +105,10 @@ Partial Public Class frmMain
                     ' a word at the very start of the text is not reported.
                     If OldWord = " " Or OldWord = vbCr Or i = 1 Or OldWord = Chr(10) Or OldWord = ";" Or OldWord = "." Then
                         If i = 1 Then Exit Function
-                        ' After vbCr the word starts two characters on, past the CR LF pair; other
-                        ' separators stay in and are trimmed or stripped by the caller.
-                        If OldWord = vbCr Then StartChar = i + 2 Else StartChar = i
+                        ' After vbCr the word starts two characters on, past the CR LF pair, and after a
+                        ' lone line feed one on; other separators stay in and are trimmed or stripped
+                        ' by the caller.
+                        If OldWord = vbCr Then StartChar = i + 2 Else If OldWord = Chr(10) Then StartChar = i + 1 Else StartChar = i
                         Exit For
                     End If
                 Next
@@ -198,7 +199,7 @@ stop_at_first_space:
         Loop
     End Sub
 
-    Private Sub LstSuggest_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub LstSuggest_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles LstSuggest.LostFocus
         ' Keeps the list open while focus moves back to the sura box.
         If Not txtSuraBox.ContainsFocus Then LstSuggest.Visible = False
     End Sub
@@ -238,11 +239,13 @@ stop_at_first_space:
 
     End Sub
 
-    Sub GenericClickHandler(ByVal sender As Object, ByVal e As EventArgs)
+    Sub GenericClickHandler(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Click
         If LstSuggest.Visible = True Then LstSuggest.Visible = False
     End Sub
 
-    Private Sub LstSuggest_SelectedValueChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub LstSuggest_SelectedValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles LstSuggest.SelectedValueChanged
+        ' Clearing or refilling the list raises this too, with no item chosen.
+        If LstSuggest.SelectedItem Is Nothing Then Exit Sub
         ' Replaces the last Len(SearchStr) characters, so the word being completed must be at the
         ' end of the box; the count suffix is dropped, e.g. "mercy (around 12 occurrence)" becomes
         ' "mercy".
@@ -263,8 +266,8 @@ stop_at_first_space:
         End If
     End Sub
 
-    Private Sub rtfIndex_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles rtfIndex.MouseMove
-        sTip = GetWordUnderMouse(rtfIndex, e.X, e.Y)
+    Private Sub rtfIndex_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles rtfIndex.MouseMove, RTFbox.MouseMove, rtfProclamation.MouseMove
+        sTip = GetWordUnderMouse(sender, e.X, e.Y)
 
         If sTip <> "" Then
             If InStr(Mid(sTip, 1, Len(sTip) - 1), vbLf) = 0 And Len(sTip) > 1 And sTip <> Nothing Then
@@ -276,13 +279,13 @@ stop_at_first_space:
                 ' fires on every small move.
                 If psTip <> sTip And InStr(sTip, ":") > 0 Then
                     seperatevals(sTip)
-                    ToolTip1.SetToolTip(rtfIndex, "Quran: " & vbCrLf & temp_rtf)
+                    ToolTip1.SetToolTip(sender, "Quran: " & vbCrLf & temp_rtf)
                 End If
             Else
-                ToolTip1.SetToolTip(rtfIndex, "")
+                ToolTip1.SetToolTip(sender, "")
             End If
         Else
-            ToolTip1.SetToolTip(rtfIndex, "")
+            ToolTip1.SetToolTip(sender, "")
         End If
         psTip = sTip
     End Sub
@@ -290,7 +293,7 @@ stop_at_first_space:
     Private Sub rtfIndex_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles rtfIndex.TextChanged
     End Sub
 
-    Private Sub btnVoice_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnVoice_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnVoice.Click
 
         ' Speak flag 2 purges queued speech, so speaking "." cancels any reading in progress, both
         ' before starting and when stopping.
@@ -346,7 +349,7 @@ stop_at_first_space:
         Exit Sub
     End Sub
 
-    Private Sub Button16_Click_2(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button16_Click_2(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button16.Click
         frmMyNotes.Show()
 
         ' Only nodes that look like a reference or a sura heading are passed to the notes form,
@@ -357,11 +360,105 @@ stop_at_first_space:
         End If
     End Sub
 
+    ''' <summary>
+    ''' Loads the selected tab's page from Files the first time it is shown.
+    ''' </summary>
+    Private Sub tbMain_Selected(ByVal sender As Object, ByVal e As System.Windows.Forms.TabControlEventArgs) Handles tbMain.Selected
+        If e.TabPage Is TabPage2 And rtfGlossary.Text = "" Then
+            rtfGlossary.LoadFile(Application.StartupPath & "\Files\Glossary.rtf")
+            txtGlosSearch.Visible = True
+            btnGlosSearch.Visible = True
+        ElseIf e.TabPage Is TabPage6 And rtfIndex.Text = "" Then
+            rtfIndex.LoadFile(Application.StartupPath & "\Files\Index.rtf")
+            txtIndexSearch.Visible = True
+            Button7.Visible = True
+        ElseIf e.TabPage Is TabPage3 And wbIntroduction.Url Is Nothing Then
+            wbIntroduction.Navigate(Application.StartupPath & "\Files\Introduction.htm")
+        ElseIf e.TabPage Is TabPage9 And wbTutorial.Url Is Nothing Then
+            wbTutorial.Navigate(Application.StartupPath & "\Files\Tutorial.htm")
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Shows Proclamation page p_var + 1; the buttons stop at the first page and at the last file.
+    ''' </summary>
+    Sub ShowProclamation()
+        rtfProclamation.LoadFile(Application.StartupPath & "\Files\Proclamation\" & p_var + 1 & ".rtf")
+        btnPPre.Enabled = p_var > 0
+        btnPNext.Enabled = IO.File.Exists(Application.StartupPath & "\Files\Proclamation\" & p_var + 2 & ".rtf")
+    End Sub
+
+    Private Sub btnPPre_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPPre.Click
+        p_var = p_var - 1
+        ShowProclamation()
+    End Sub
+
+    Private Sub btnPNext_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPNext.Click
+        p_var = p_var + 1
+        ShowProclamation()
+    End Sub
+
+    ''' <summary>
+    ''' Finds the next match after start, selects it and scrolls to it; with none, says so and
+    ''' starts again from the top.
+    ''' </summary>
+    Sub FindNext(ByVal box As RichTextBox, ByVal text As String)
+        If start >= box.TextLength Then start = 0
+        indexOfSearchText = box.Find(text, start, RichTextBoxFinds.None)
+        If indexOfSearchText >= 0 Then
+            box.Select(indexOfSearchText, Len(text))
+            box.Focus()
+            box.ScrollToCaret()
+            start = indexOfSearchText + Len(text)
+        Else
+            start = 0
+            MsgBox(text & " not found", MsgBoxStyle.Information)
+        End If
+    End Sub
+
+    Private Sub btnGlosSearch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnGlosSearch.Click
+        FindNext(rtfGlossary, txtGlosSearch.Text)
+    End Sub
+
+    Private Sub Button7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button7.Click
+        FindNext(rtfIndex, txtIndexSearch.Text)
+    End Sub
+
+    ''' <summary>
+    ''' Ctrl+F asks the browser control for its own Find dialog.
+    ''' </summary>
+    Private Sub btnIntroFind_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnIntroFind.Click, btnAppFind.Click
+        If sender Is btnIntroFind Then wbIntroduction.Focus() Else wbApp.Focus()
+        SendKeys.Send("^f")
+    End Sub
+
+    Private Sub cmbApp_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbApp.SelectedIndexChanged
+        wbApp.Navigate(Application.StartupPath & "\Files\Appendices\" & Mid(cmbApp.Text, 1, 2) & ".htm")
+    End Sub
+
+    ''' <summary>
+    ''' Lists the appendices whose page text holds the search text, special characters ignored.
+    ''' </summary>
+    Private Sub btnAppSearch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAppSearch.Click
+        AppSearchText = Regex.Replace(txtAppSearch.Text, "[^A-Za-z0-9 ]", "")
+        AppSideView.Nodes.Clear()
+        For Each app As String In cmbApp.Items
+            Dim page As String = IO.File.ReadAllText(Application.StartupPath & "\Files\Appendices\" & Mid(app, 1, 2) & ".htm")
+            If Trim(AppSearchText) <> "" And InStr(Regex.Replace(Regex.Replace(page, "<[^>]*>", " "), "[^A-Za-z0-9 ]", ""), AppSearchText, CompareMethod.Text) > 0 Then
+                AppSideView.Nodes.Add(app)
+            End If
+        Next
+    End Sub
+
+    Private Sub AppSideView_AfterSelect(ByVal sender As Object, ByVal e As System.Windows.Forms.TreeViewEventArgs) Handles AppSideView.AfterSelect
+        cmbApp.SelectedIndex = cmbApp.Items.IndexOf(e.Node.Text)
+    End Sub
+
     Private Sub TabPage7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
 
     End Sub
 
-    Private Sub txtNoOfVerses_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtNoOfVerses_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtNoOfVerses.LostFocus
         ' Val gives 0 for non-numeric text such as "abc", so that is rejected like an empty box,
         ' and focus is sent back.
         If Trim(txtNoOfVerses.Text) = "" Or Trim(Val(txtNoOfVerses.Text)) = "0" Then
@@ -370,7 +467,7 @@ stop_at_first_space:
         End If
     End Sub
 
-    Private Sub txtInterBLines_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtInterBLines_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtInterBLines.LostFocus
         If Trim(txtInterBLines.Text) = "" Or Trim(Val(txtInterBLines.Text)) = "0" Then
             MsgBox("Please enter valid number in the No. of Blank Lines between Verses box", MsgBoxStyle.Information)
             txtInterBLines.Focus()

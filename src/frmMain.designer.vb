@@ -533,6 +533,7 @@ Partial Class frmMain
                     Or System.Windows.Forms.AnchorStyles.Left) _
                     Or System.Windows.Forms.AnchorStyles.Right, System.Windows.Forms.AnchorStyles)
         Me.RTFbox.AutoWordSelection = True
+        Me.RTFbox.ContextMenuStrip = Me.popupQRTF
         Me.RTFbox.BackColor = System.Drawing.Color.White
         Me.RTFbox.BorderStyle = System.Windows.Forms.BorderStyle.None
         Me.RTFbox.Location = New System.Drawing.Point(6, 16)
