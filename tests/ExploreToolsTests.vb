@@ -100,6 +100,7 @@ Public Class ExploreToolsTests
         Dim saved As New RichTextBox()
         saved.LoadFile(file)
         Equal(main.RTFbox.Text.Replace(vbCr, ""), saved.Text)
+        File.Delete(file)
     End Sub
 
     <Test()>
@@ -162,5 +163,6 @@ Public Class ExploreToolsTests
         End Try
         Pump(500)
         Check(File.Exists(folder & "/asked"), "the dictionary page of the selected word asked for")
+        Directory.Delete(folder, True)
     End Sub
 End Class
