@@ -100,7 +100,7 @@ Public Class ExploreToolsTests
         Dim saved As New RichTextBox()
         saved.LoadFile(file)
         Equal(main.RTFbox.Text.Replace(vbCr, ""), saved.Text)
-        File.Delete(file)
+        IO.File.Delete(file)
     End Sub
 
     <Test()>
