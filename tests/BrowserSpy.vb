@@ -25,6 +25,13 @@ Public Class BrowserSpy
         Next
     End Sub
 
+    ''' <summary>The page last asked for, beside the program, after checking that it exists.</summary>
+    Shared Function LastPage() As String
+        Dim page As String = Pages.Last().Replace("\", "/")
+        Check(File.Exists(page), "the page exists: " & page)
+        Return page.Substring(Application.StartupPath.Length)
+    End Function
+
     Public Overrides Function Invoke(ByVal message As IMessage) As IMessage
         Dim c As IMethodCallMessage = CType(message, IMethodCallMessage)
         Dim result As Object = Nothing

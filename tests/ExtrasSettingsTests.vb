@@ -10,9 +10,7 @@ Public Class ExtrasSettingsTests
         BrowserSpy.Watch(main.wbConcord)
         main.tbMain.SelectedTab = main.TabPage10
         main.cmbConcordance.SelectedIndex = 2
-        Dim page As String = BrowserSpy.Pages.Last().Replace("\", "/")
-        Equal(Application.StartupPath & "/Files/Concordance/Footnotes Condordance.htm", page)
-        Check(File.Exists(page), "the page exists")
+        Equal("/Files/Concordance/Footnotes Condordance.htm", BrowserSpy.LastPage())
     End Sub
 
     Private Function NumberDivision() As frmMain

@@ -4,13 +4,6 @@ Imports QuranExplorer
 ''' Index tabs.</summary>
 Public Class PagesTests
 
-    ''' <summary>The page last asked of a browser, as a path of this machine, and that it exists.</summary>
-    Private Function LastPage() As String
-        Dim page As String = BrowserSpy.Pages.Last().Replace("\", "/")
-        Check(File.Exists(page), "the page exists: " & page)
-        Return page.Substring(Application.StartupPath.Length)
-    End Function
-
     <Test()>
     Public Sub ProclamationStepsThroughItsPagesAndStopsAtBothEnds()
         Dim main As frmMain = OpenMain()
@@ -53,11 +46,11 @@ Public Class PagesTests
         Dim main As frmMain = OpenMain()
         BrowserSpy.Watch(main.wbIntroduction, main.wbTutorial)
         main.tbMain.SelectedTab = main.TabPage3
-        Equal("/Files/Introduction.htm", LastPage())
+        Equal("/Files/Introduction.htm", BrowserSpy.LastPage())
         main.btnIntroFind.PerformClick()
         Equal(main.wbIntroduction, main.ActiveControl)
         main.tbMain.SelectedTab = main.TabPage9
-        Equal("/Files/Tutorial.htm", LastPage())
+        Equal("/Files/Tutorial.htm", BrowserSpy.LastPage())
     End Sub
 
     <Test()>
@@ -66,7 +59,7 @@ Public Class PagesTests
         BrowserSpy.Watch(main.wbApp)
         main.tbMain.SelectedTab = main.TabPage5
         main.cmbApp.SelectedIndex = 1
-        Equal("/Files/Appendices/02.htm", LastPage())
+        Equal("/Files/Appendices/02.htm", BrowserSpy.LastPage())
         Check(main.txtAppSearch.AutoCompleteCustomSource.Contains("mercy (around 3 occurrence)"), "the word suggested")
         main.txtAppSearch.Text = "mercy (around 3 occurrence)"
         Equal("mercy", main.txtAppSearch.Text)
@@ -74,7 +67,7 @@ Public Class PagesTests
         Equal("06|15|27", String.Join("|", main.AppSideView.Nodes.Cast(Of TreeNode)().Select(Function(n) n.Text.Substring(0, 2))))
         main.AppSideView.SelectedNode = main.AppSideView.Nodes(1)
         Equal(14, main.cmbApp.SelectedIndex)
-        Equal("/Files/Appendices/15.htm", LastPage())
+        Equal("/Files/Appendices/15.htm", BrowserSpy.LastPage())
         main.txtAppSearch.Text = "Covenant!"
         main.btnAppSearch.PerformClick()
         Equal("02", main.AppSideView.Nodes.Cast(Of TreeNode)().Single().Text.Substring(0, 2))
