@@ -256,6 +256,7 @@ Partial Public Class frmMain
                 RTFbox.SelectedText = Chr(13) + Chr(10) & Chr(13) + Chr(10)
 
                 RTFbox.SelectionAlignment = HorizontalAlignment.Left
+                sideview.SelectedNode = sideview.Nodes("Search")
                 sideview.Nodes("Search").Nodes.Clear()
                 rich_display = True
 
@@ -297,7 +298,6 @@ Partial Public Class frmMain
                 sideview.Focus()
                 sideview.CollapseAll()
 
-                sideview.SelectedNode = sideview.Nodes("Search")
                 sideview.SelectedNode.Expand()
 
                 recset.Close()
@@ -587,11 +587,11 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub CopyUnformattedToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CopyUnformattedToolStripMenuItem.Click
-        Clipboard.SetText(RTFbox.SelectedText)
+        If RTFbox.SelectedText <> "" Then Clipboard.SetText(RTFbox.SelectedText)
     End Sub
 
     Private Sub ToolStripMenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem2.Click
-        Clipboard.SetText(RTFbox.Text)
+        If RTFbox.Text <> "" Then Clipboard.SetText(RTFbox.Text)
     End Sub
 
     Private Sub JumpToVerseToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles JumpToVerseToolStripMenuItem.Click

@@ -172,7 +172,10 @@ stop_at_first_space:
             doLookup(SearchStr)
         End If
 
-        If LstSuggest.Items.Count > 0 Then LstSuggest.Visible = True
+        If LstSuggest.Items.Count > 0 Then
+            LstSuggest.Visible = True
+            LstSuggest.BringToFront()
+        End If
     End Sub
 
     Sub doLookup(ByVal input As String)
@@ -398,12 +401,17 @@ stop_at_first_space:
         ShowProclamation()
     End Sub
 
+    Private lastFind As String
+
     ''' <summary>
     ''' Finds the next match after start, selects it and scrolls to it; with none, says so and
-    ''' starts again from the top.
+    ''' starts again from the top. Another word or box starts from the top; an empty word finds
+    ''' nothing.
     ''' </summary>
     Sub FindNext(ByVal box As RichTextBox, ByVal text As String)
-        If start >= box.TextLength Then start = 0
+        If text = "" Then Exit Sub
+        If start >= box.TextLength Or lastFind <> box.Name & ":" & text Then start = 0
+        lastFind = box.Name & ":" & text
         indexOfSearchText = box.Find(text, start, RichTextBoxFinds.None)
         If indexOfSearchText >= 0 Then
             box.Select(indexOfSearchText, Len(text))
@@ -444,7 +452,7 @@ stop_at_first_space:
         AppSideView.Nodes.Clear()
         For Each app As String In cmbApp.Items
             Dim page As String = IO.File.ReadAllText(Application.StartupPath & "\Files\Appendices\" & Mid(app, 1, 2) & ".htm")
-            If Trim(AppSearchText) <> "" And InStr(Regex.Replace(Regex.Replace(page, "<[^>]*>", " "), "[^A-Za-z0-9 ]", ""), AppSearchText, CompareMethod.Text) > 0 Then
+            If Trim(AppSearchText) <> "" And InStr(Regex.Replace(Net.WebUtility.HtmlDecode(Regex.Replace(page, "<[^>]*>", " ")), "[^A-Za-z0-9 ]", ""), AppSearchText, CompareMethod.Text) > 0 Then
                 AppSideView.Nodes.Add(app)
             End If
         Next

@@ -74,6 +74,18 @@ Public Class ExploreTests
     End Sub
 
     <Test()>
+    Public Sub SearchAfterAVerseOrAHitIsShownShowsItsOwnResults()
+        Dim main As frmMain = OpenMain()
+        Go(main, "2:3")
+        Go(main, "mercy")
+        Check(main.RTFbox.Text.StartsWith("Total Number of Verses: 2") And Not main.RTFbox.Text.Contains("[2:1]"), "the results after a verse")
+        main.sideview.SelectedNode = main.sideview.Nodes("Search").Nodes("1:3")
+        Go(main, "god")
+        Check(main.RTFbox.Text.StartsWith("Total Number of Verses: 7"), "the results after a hit")
+        Equal("Search", main.sideview.SelectedNode.Text)
+    End Sub
+
+    <Test()>
     Public Sub SearchScopeTakesAnyOrAllOfTheWords()
         Dim main As frmMain = OpenMain()
         main.chkSScope.Text = "Any Word"

@@ -11,6 +11,7 @@ Public Class ExploreToolsTests
         main.txtSuraBox.Focus()
         main.txtSuraBox.SelectedText = "merc"
         Check(main.LstSuggest.Visible, "the list shown")
+        Check(main.TabPage4.Controls(0) Is main.LstSuggest, "the list in front")
         Equal("merciful (around 3 occurrence)|mercy (around 2 occurrence)", String.Join("|", main.LstSuggest.Items.Cast(Of String)()))
         main.LstSuggest.SelectedIndex = 1
         Equal("mercy", main.txtSuraBox.Text)
@@ -140,6 +141,11 @@ Public Class ExploreToolsTests
         main.RTFbox.Select(main.RTFbox.Text.IndexOf("Judgment"), 8)
         main.SearchSelectedWordPhraseInQuranToolStripMenuItem.PerformClick()
         Equal("1:4", Hits(main))
+        main.RTFbox.Select(0, 0)
+        main.CopyUnformattedToolStripMenuItem.PerformClick()
+        main.Button11.PerformClick()
+        main.ToolStripMenuItem2.PerformClick()
+        Check(main.Visible And main.RTFbox.Text = "", "nothing to copy, and the program goes on")
     End Sub
 
     ''' <summary>There is no browser here: Mono looks for the page as a program, first in the

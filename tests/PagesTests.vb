@@ -42,6 +42,27 @@ Public Class PagesTests
     End Sub
 
     <Test()>
+    Public Sub AnotherWordOrBoxIsSearchedFromTheTopAndAnEmptyBoxFindsNothing()
+        Dim main As frmMain = OpenMain()
+        main.tbMain.SelectedTab = main.TabPage2
+        main.txtGlosSearch.Text = "Hereafter"
+        main.btnGlosSearch.PerformClick()
+        main.txtGlosSearch.Text = "Lord"
+        main.btnGlosSearch.PerformClick()
+        Equal(main.rtfGlossary.Text.IndexOf("Lord"), main.rtfGlossary.SelectionStart)
+        main.tbMain.SelectedTab = main.TabPage6
+        main.txtIndexSearch.Text = "Lord"
+        main.Button7.PerformClick()
+        Equal(main.rtfIndex.Text.IndexOf("Lord"), main.rtfIndex.SelectionStart)
+        main.txtIndexSearch.Text = ""
+        main.Button7.PerformClick()
+        main.tbMain.SelectedTab = main.TabPage2
+        main.txtGlosSearch.Text = ""
+        main.btnGlosSearch.PerformClick()
+        Check(Dialogs.Seen.Count = 0, "no message")
+    End Sub
+
+    <Test()>
     Public Sub IntroductionAndTutorialOpenTheirPagesAndFindAsksTheBrowser()
         Dim main As frmMain = OpenMain()
         BrowserSpy.Watch(main.wbIntroduction, main.wbTutorial)
@@ -71,6 +92,9 @@ Public Class PagesTests
         main.txtAppSearch.Text = "Covenant!"
         main.btnAppSearch.PerformClick()
         Equal("02", main.AppSideView.Nodes.Cast(Of TreeNode)().Single().Text.Substring(0, 2))
+        main.txtAppSearch.Text = "Drugs & Alcohol"
+        main.btnAppSearch.PerformClick()
+        Equal("35", main.AppSideView.Nodes.Cast(Of TreeNode)().Single().Text.Substring(0, 2))
         main.btnAppFind.PerformClick()
         Equal(main.wbApp, main.ActiveControl)
     End Sub
