@@ -24,9 +24,13 @@ Namespace Global.ADODB
     Public Class Connection
         Friend Db As SqliteConnection
 
-        Public Sub Open(ByVal ConnectionString As String)
+        ' Registration is global: every connection opened afterwards binds these functions.
+        Shared Sub New()
             SqliteFunction.RegisterFunction(GetType(JetInstr))
             SqliteFunction.RegisterFunction(GetType(JetLike))
+        End Sub
+
+        Public Sub Open(ByVal ConnectionString As String)
             Dim file As String = Regex.Match(ConnectionString, "Data Source=([^;]*)", RegexOptions.IgnoreCase).Groups(1).Value
             Db = New SqliteConnection("Data Source=" & file.Replace("\", "/"))
             Db.Open()
