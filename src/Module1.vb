@@ -12,14 +12,14 @@ Module Module1
     Dim ColorColl As Collection
     Dim highligh_thread As Thread
 
-    Declare Function LockWindowUpdate Lib "user32" (ByVal hwnd As Long) As Long
-    Declare Function SendMessageP Lib "user32" Alias "SendMessageA" (ByVal hwnd As Long, ByVal wMsg As Long, ByVal wParam As Long, lParam As POINTL) As Long
+    Declare Function LockWindowUpdate Lib "user32" (ByVal hwnd As IntPtr) As Integer
+    Declare Function SendMessageP Lib "user32" Alias "SendMessageA" (ByVal hwnd As IntPtr, ByVal wMsg As Integer, ByVal wParam As IntPtr, lParam As POINTL) As IntPtr
     Structure POINTL
-        Dim X As Long
-        Dim Y As Long
+        Dim X As Integer
+        Dim Y As Integer
     End Structure
-    Declare Function HideCaret Lib "user32" (ByVal hwnd As Long) As Long
-    Private Declare Function SendMessage Lib "user32" Alias "SendMessageA" (ByVal hwnd As Long, ByVal wMsg As Long, ByVal wParam As Long, ByVal lParam As String) As Long
+    Declare Function HideCaret Lib "user32" (ByVal hwnd As IntPtr) As Integer
+    Private Declare Function SendMessage Lib "user32" Alias "SendMessageA" (ByVal hwnd As IntPtr, ByVal wMsg As Integer, ByVal wParam As IntPtr, ByVal lParam As String) As IntPtr
 
     Const EM_SCROLL = &HB5
 
@@ -39,17 +39,16 @@ Module Module1
         Dim ColorChanged As Boolean
         GetColorTable(mRTF)
         Dim i As Long
-        For i = 1 To ColorColl.Count
-            ' Item 1 stands for the auto color, so item i is RTF color index i - 1. For example,
-            ' the third color in the table is item 4 and gives \highlight3.
+        For i = 2 To ColorColl.Count
+            ' Item 1 stands for the auto color and is skipped, so item i is RTF color index i - 1.
+            ' For example, the third color in the table is item 4 and gives \highlight3.
             If ColorColl.Item(i) = RGB(mHighLightColor.R, mHighLightColor.G, mHighLightColor.B) Then
                 ColorTableCount = i - 1
                 Exit For
             End If
         Next
-        ' Zero means the color is not in the table yet. A black highlight also lands here because
-        ' it equals the placeholder. Coloring the first match makes the control add the color, and
-        ' then the table is read again.
+        ' Zero means the color is not in the table yet. Coloring the first match makes the control
+        ' add the color, and then the table is read again.
         If ColorTableCount = 0 Then
             i = mRTF.Find(mWord, RichTextBoxFinds.None)
             If i < 0 Then
@@ -66,7 +65,7 @@ Module Module1
             mRTF.SelectionBackColor = mHighLightColor
             GetColorTable(mRTF)
             'find the color number in the collection
-            For i = 1 To ColorColl.Count
+            For i = 2 To ColorColl.Count
                 If ColorColl.Item(i) = RGB(mHighLightColor.R, mHighLightColor.G, mHighLightColor.B) Then
                     ColorTableCount = i - 1
                     Exit For
@@ -209,7 +208,7 @@ Module Module1
         Dim ColorChanged As Boolean
         GetColorTable(mRTF)
         Dim i, k As Long
-        For i = 1 To ColorColl.Count
+        For i = 2 To ColorColl.Count
             If ColorColl.Item(i) = RGB(mHighLightColor.R, mHighLightColor.G, mHighLightColor.B) Then
                 ColorTableCount = i - 1
                 Exit For
@@ -233,7 +232,7 @@ Module Module1
             mRTF.SelectionBackColor = mHighLightColor
             GetColorTable(mRTF)
             'find the color number in the collection
-            For i = 1 To ColorColl.Count
+            For i = 2 To ColorColl.Count
                 If ColorColl.Item(i) = RGB(mHighLightColor.R, mHighLightColor.G, mHighLightColor.B) Then
                     ColorTableCount = i - 1
                     Exit For

@@ -147,7 +147,9 @@ Partial Public Class frmMain
         RTFspeak()
         Exit Sub
 err_gen:
-        ' Any error lands here and skips the speech call.
+        ' Any error lands here and skips the speech call. The recordset is closed so that the next
+        ' selection can open it again.
+        If recset.State = ADODB.ObjectStateEnum.adStateOpen Then recset.Close()
         MsgBox(Err.Description.ToString)
     End Sub
 #End Region

@@ -161,7 +161,7 @@ Partial Public Class frmMain
                     tmpSrchString = txtSuraBox.Text
                     ' With special characters ignored, only letters, digits and spaces are
                     ' searched, and the search runs against AEVQ1 instead of AEVQSch.
-                    txtSuraBox.Text = Regex.Replace(txtSuraBox.Text, "[^A-za-z0-9 ]", "")
+                    txtSuraBox.Text = Regex.Replace(txtSuraBox.Text, "[^A-Za-z0-9 ]", "")
 
                 Else
 
@@ -172,7 +172,7 @@ Partial Public Class frmMain
                 If chkSScope.Text = "Any Word" Then
 
 
-                    search_Words = Split(txtSuraBox.Text, " ")
+                    search_Words = txtSuraBox.Text.Split(New Char() {" "c}, StringSplitOptions.RemoveEmptyEntries)
                     ' Each word becomes its own parenthesised condition, joined as "(...) or
                     ' (...)".
                     For j = search_Words.Length - 1 To 0 Step -1
@@ -195,7 +195,7 @@ Partial Public Class frmMain
 
                 ElseIf chkSScope.Text = "All Word(s)" Then
 
-                    search_Words = Split(txtSuraBox.Text, " ")
+                    search_Words = txtSuraBox.Text.Split(New Char() {" "c}, StringSplitOptions.RemoveEmptyEntries)
 
                     For j = search_Words.Length - 1 To 0 Step -1
 
@@ -431,7 +431,9 @@ Partial Public Class frmMain
 
         End While
 
-        ' This resets the colour so text typed afterwards is not highlighted.
+        ' This resets the colour so text typed afterwards is not highlighted; the last match is
+        ' deselected first so that it keeps its highlight.
+        RTFbox.SelectionLength = 0
         RTFbox.SelectionBackColor = Color.White
     End Sub
 

@@ -230,7 +230,7 @@ Partial Public Class frmMain
         NumDiv.Text = rtfNum.Text
         NumDiv.Text = Replace(NumDiv.Text, vbTab, "")
         NumDiv.Text = Replace(NumDiv.Text, vbCrLf, "")
-        NumDiv.Text = Replace(NumDiv.Text, " ", "")
+        NumDiv.Text = System.Text.RegularExpressions.Regex.Replace(NumDiv.Text, "[^0-9]", "")
         K1 = 0
         K2 = 0
         I = ""
@@ -244,8 +244,7 @@ Partial Public Class frmMain
             N = Val(NumDiv.Text)
         Else
 
-            ' Same digit-by-digit division as the fixed-19 check, but without stripping non-digits
-            ' first; Val turns a non-digit into 0.
+            ' Same digit-by-digit division as the fixed-19 check, on the digits alone.
             N1 = N1 + 1 : K1 = Val(Mid(NumDiv.Text, N1, 1))
             Do While N1 < Len(NumDiv.Text)
                 N1 = N1 + 1

@@ -51,13 +51,14 @@ Partial Public Class frmMain
                     SqlCom.Close()
                 ElseIf sur1 <> 0 And ver1 <> 0 Then
                     SqlCom.Open("Select Sura,Verse,Words from AEVQSch where sura = " & sur1 & " and verse = " & ver1 & " order by sura, verse", sqlCon, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
-                    temp_rtf = SqlCom.Fields("Words").Value
+                    If Not SqlCom.EOF Then temp_rtf = SqlCom.Fields("Words").Value
                     SqlCom.Close()
                 End If
             ElseIf InStr(txtSuraBox, ",") <> 0 Then
                 temp_pos = InStr(txtSuraBox, ":")
                 sur1 = Val(Mid(txtSuraBox, 1, temp_pos))
-                stxtSuraBox = Mid(txtSuraBox, temp_pos + 1)
+                ' A comma after the last verse, as in "2:1,3,", is dropped.
+                stxtSuraBox = Trim(Mid(txtSuraBox, temp_pos + 1)).Trim(","c)
 
                 ' Only digits, whitespace and commas may pass, because the list goes into the IN
                 ' clause as typed, e.g. "2:1, 5,7".
@@ -77,7 +78,7 @@ Partial Public Class frmMain
 
                 If sur1 <> 0 And ver1 <> 0 Then
                     SqlCom.Open("Select Sura,Verse,Words from AEVQSch where sura = " & sur1 & " and verse = " & ver1 & " order by sura, verse", sqlCon, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
-                    temp_rtf = SqlCom.Fields("Words").Value
+                    If Not SqlCom.EOF Then temp_rtf = SqlCom.Fields("Words").Value
                     SqlCom.Close()
                 End If
             End If
@@ -97,7 +98,8 @@ Partial Public Class frmMain
         With Rtf
             StrLen = Len(.Text)
             Text = .Text
-            CharIndex = Rtf.GetCharIndexFromPosition(Pt)
+            ' The index is zero-based and Mid is one-based, hence the 1 added.
+            CharIndex = Rtf.GetCharIndexFromPosition(Pt) + 1
             If CharIndex > 0 Then
                 For i = CharIndex To 1 Step -1
                     OldWord = Mid(Text, i, 1)
@@ -297,6 +299,7 @@ stop_at_first_space:
     End Sub
 
     Private Sub btnVoice_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnVoice.Click
+        If voice_enable = False Then Exit Sub
 
         ' Speak flag 2 purges queued speech, so speaking "." cancels any reading in progress, both
         ' before starting and when stopping.
@@ -318,10 +321,11 @@ stop_at_first_space:
     End Sub
 
     Sub initVoice()
-        ' A missing speech engine does not raise here; voice_enable then gates RTFspeak.
+        ' A missing speech engine does not raise here; voice_enable then gates btnVoice_Click and
+        ' RTFspeak.
         On Error Resume Next
         SAPI = CreateObject("SAPI.spvoice")
-        If IsReference(SAPI) Then voice_enable = True Else voice_enable = False
+        If SAPI IsNot Nothing Then voice_enable = True Else voice_enable = False
     End Sub
 
     Private Sub RTFbox_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles RTFbox.TextChanged
@@ -357,7 +361,7 @@ stop_at_first_space:
 
         ' Only nodes that look like a reference or a sura heading are passed to the notes form,
         ' which then loads them through its button handler.
-        If InStr(sideview.SelectedNode.Text, ":") > 0 Or InStr(sideview.SelectedNode.Text, "Sura") > 0 Then
+        If sideview.SelectedNode IsNot Nothing AndAlso (InStr(sideview.SelectedNode.Text, ":") > 0 Or InStr(sideview.SelectedNode.Text, "Sura") > 0) Then
             frmMyNotes.txtLocation.Text = sideview.SelectedNode.Text
             frmMyNotes.Button2_Click(sender, e)
         End If

@@ -21,6 +21,11 @@ Namespace Global.ADODB
         adLockOptimistic = 3
     End Enum
 
+    Public Enum ObjectStateEnum
+        adStateClosed = 0
+        adStateOpen = 1
+    End Enum
+
     Public Class Connection
         Friend Db As SqliteConnection
 
@@ -53,13 +58,15 @@ Namespace Global.ADODB
         Private names As New List(Of String)
         Private rows As New List(Of Object())
         Private position As Integer
+        Public State As ObjectStateEnum
 
+        ''' <summary>As in ADO, a recordset that is still open cannot be opened again.</summary>
         Public Sub Open(ByVal Source As String, ByVal ActiveConnection As Connection, Optional ByVal CursorType As CursorTypeEnum = CursorTypeEnum.adOpenForwardOnly, Optional ByVal LockType As LockTypeEnum = LockTypeEnum.adLockReadOnly)
+            If State = ObjectStateEnum.adStateOpen Then Throw New InvalidOperationException("Operation is not allowed when the object is open.")
             Load(ActiveConnection, Source, Nothing)
         End Sub
 
         Friend Sub Load(ByVal connection As Connection, ByVal sql As String, ByVal values As Object)
-            Close()
             Using cmd As New SqliteCommand(sql, connection.Db)
                 If values IsNot Nothing Then
                     For Each v As Object In values
@@ -77,6 +84,7 @@ Namespace Global.ADODB
                     End While
                 End Using
             End Using
+            State = ObjectStateEnum.adStateOpen
         End Sub
 
         Public ReadOnly Property EOF() As Boolean
@@ -99,6 +107,7 @@ Namespace Global.ADODB
             names.Clear()
             rows.Clear()
             position = 0
+            State = ObjectStateEnum.adStateClosed
         End Sub
 
         Public ReadOnly Property Fields(ByVal Index As Object) As Field

@@ -34,6 +34,11 @@ Public Class ExploreTests
         main.txtNoOfVerses.Text = "3"
         Go(main, "2:4")
         Check(main.RTFbox.Text.StartsWith("[2:4]") And main.RTFbox.Text.Contains("[2:6]") And Not main.RTFbox.Text.Contains("[2:7]"), "2:4 to 2:6")
+        main.txtVerseSize.Text = "99999999999"
+        Go(main, "2:5")
+        main.txtVerseSize.Text = "13"
+        Go(main, "2:6")
+        Check(main.RTFbox.Text.StartsWith("[2:6]"), "the next verse after one that could not be shown")
     End Sub
 
     <Test()>
@@ -91,8 +96,12 @@ Public Class ExploreTests
         main.chkSScope.Text = "Any Word"
         Go(main, "worship help")
         Equal("1:5 2:3", Hits(main))
+        Go(main, "worship  help")
+        Equal("1:5 2:3", Hits(main))
         main.chkSScope.Text = "All Word(s)"
         Go(main, "worship help")
+        Equal("1:5", Hits(main))
+        Go(main, "worship  help")
         Equal("1:5", Hits(main))
         main.chkSScope.Text = "Exact Text"
         Go(main, "worship help")

@@ -117,6 +117,11 @@ Public Class ExploreToolsTests
         Check(tip.Contains("[1:1]") And tip.Contains("[1:3]") And Not tip.Contains("[1:4]"), "a range across suras: " & tip)
         tip = Hover(main, main.RTFbox, "2:5-6")
         Check(tip.Contains("[2:5]") And tip.Contains("[2:6]") And Not tip.Contains("[2:7]"), "a range in a sura: " & tip)
+        main.RTFbox.Text = "See 2:4,6, not 2:99 nor 2:98- here"
+        tip = Hover(main, main.RTFbox, "2:4,6,")
+        Check(tip.Contains("[2:4]") And tip.Contains("[2:6]") And Not tip.Contains("[2:5]"), "a list with a comma after it: " & tip)
+        Check(Not Hover(main, main.RTFbox, "2:99").Contains("["), "no verse for 2:99")
+        Check(Not Hover(main, main.RTFbox, "2:98-").Contains("["), "no verse for 2:98-")
     End Sub
 
     <Test()>

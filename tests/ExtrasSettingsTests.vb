@@ -70,6 +70,11 @@ Public Class ExtrasSettingsTests
         main.Button15.PerformClick()
         Equal("This number IS A multiple of 7" & vbLf & "(7 x " & (12345671234561L \ 7) & ")", main.rtfRes1.Text.Replace(vbCr, ""))
         Equal("The no. of digits is 14 which is a multiple of 7 (7 x 2)", main.rtfRes2.Text)
+        main.rtfNum.Text = "3,8" & vbLf & "0"
+        Dialogs.Answer("OK", "19")
+        main.Button15.PerformClick()
+        Equal("This number IS A multiple of 19" & vbLf & "(19 x 20)", main.rtfRes1.Text.Replace(vbCr, ""))
+        Equal("The no. of digits is 3 - NOT a multiple of 19.", main.rtfRes2.Text)
         main.rtfNum.Text = "38"
         Dialogs.Answer("OK", "")
         main.Button15.PerformClick()
