@@ -354,10 +354,10 @@ Partial Public Class frmMain
 
 
     ''' <summary>
-    ''' Choosing an entry from the list acts as if Button1 were clicked.
+    ''' Choosing an entry from the list acts as if Go! were clicked.
     ''' </summary>
     Private Sub txtSuraBox_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtSuraBox.SelectedIndexChanged
-        Call Button1_Click(sender, e)
+        Call btnGo_Click(sender, e)
 
     End Sub
 
@@ -599,7 +599,7 @@ Partial Public Class frmMain
     Private Sub JumpToVerseToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles JumpToVerseToolStripMenuItem.Click
         ' Only the reference is kept, so a selected "[2:3]" jumps to 2:3.
         txtSuraBox.Text = Regex.Replace(RTFbox.SelectedText, "([^\d^:^,^-]*)", "")
-        Call Button1_Click(sender, e)
+        Call btnGo_Click(sender, e)
     End Sub
 
     Private Sub GetDictionaryMeaningFromToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GetDictionaryMeaningFromToolStripMenuItem.Click

@@ -90,7 +90,7 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub Button1_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         ' The defaults are written first and then read back, so the screen shows the restored
         ' values.
         RestoreDefault()
@@ -115,7 +115,7 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub Button8_Click_2(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button8.Click
+    Private Sub Button8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button8.Click
         System.Diagnostics.Process.Start(Application.StartupPath & "\Files\Numbers.htm")
     End Sub
 
@@ -196,7 +196,7 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub Button16_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClearNumDiv.Click
+    Private Sub btnClearNumDiv_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClearNumDiv.Click
         clearNumDiv()
     End Sub
     Sub clearNumDiv()
@@ -205,7 +205,7 @@ Partial Public Class frmMain
         rtfRes2.Clear()
     End Sub
 
-    Private Sub Button15_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button15.Click
+    Private Sub Button15_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button15.Click
         ' Errors are skipped from here on, so an empty or non-numeric divisor entry leaves Divisor
         ' at 0, which the next check turns into 19.
         On Error Resume Next
@@ -272,7 +272,7 @@ Partial Public Class frmMain
 
     Private Sub SearchSelectedWordPhraseInQuranToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SearchSelectedWordPhraseInQuranToolStripMenuItem.Click
         txtSuraBox.Text = Trim$(RTFbox.SelectedText)
-        Call Button1_Click(sender, e)
+        Call btnGo_Click(sender, e)
     End Sub
 
     Private Sub FillSearchResult()

@@ -154,7 +154,7 @@ err_gen:
     End Sub
 #End Region
 #Region " Common Search and Sura Handler "
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnGo.Click
+    Private Sub btnGo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnGo.Click
         Me.lbl_warning.Visible = True
         Call go_click()
         Me.lbl_warning.Visible = False

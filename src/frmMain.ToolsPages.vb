@@ -356,7 +356,7 @@ stop_at_first_space:
         Exit Sub
     End Sub
 
-    Private Sub Button16_Click_2(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button16.Click
+    Private Sub Button16_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button16.Click
         frmMyNotes.Show()
 
         ' Only nodes that look like a reference or a sura heading are passed to the notes form,
