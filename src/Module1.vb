@@ -32,7 +32,7 @@ Module Module1
         If InStr(1, mRTF.Text, mWord, vbTextCompare) = 0 Then Exit Function
         Dim lngOldPos, varLine As Long
         lngOldPos = SendMessage(mRTF.Handle, EM_GETFIRSTVISIBLELINE, 0&, 0)
-        Dim IntPosInRtf, NumPosLine, ColorTableCount As Long
+        Dim IntPosInRtf, NumPosLine, ColorTableIndex As Long
         Dim Backupcolor As Color
         Dim Backupposition As Long
         Dim BackupPosLine As Long
@@ -43,13 +43,13 @@ Module Module1
             ' Item 1 stands for the auto color and is skipped, so item i is RTF color index i - 1.
             ' For example, the third color in the table is item 4 and gives \highlight3.
             If ColorColl.Item(i) = RGB(mHighLightColor.R, mHighLightColor.G, mHighLightColor.B) Then
-                ColorTableCount = i - 1
+                ColorTableIndex = i - 1
                 Exit For
             End If
         Next
         ' Zero means the color is not in the table yet. Coloring the first match makes the control
         ' add the color, and then the table is read again.
-        If ColorTableCount = 0 Then
+        If ColorTableIndex = 0 Then
             i = mRTF.Find(mWord, RichTextBoxFinds.None)
             If i < 0 Then
                 If DontLock = False Then
@@ -67,7 +67,7 @@ Module Module1
             'find the color number in the collection
             For i = 2 To ColorColl.Count
                 If ColorColl.Item(i) = RGB(mHighLightColor.R, mHighLightColor.G, mHighLightColor.B) Then
-                    ColorTableCount = i - 1
+                    ColorTableIndex = i - 1
                     Exit For
                 End If
             Next
@@ -104,7 +104,7 @@ Module Module1
         ' The markers are plain text inside the RTF, so any text that already contains them is
         ' rewritten too.
         strRtf = Replace(strRtf, "%%%ZENDBB%%%", "\highlight0 ")
-        strRtf = Replace(strRtf, "%%%ZSTART%%%", "\highlight" & ColorTableCount & " ")
+        strRtf = Replace(strRtf, "%%%ZSTART%%%", "\highlight" & ColorTableIndex & " ")
         mRTF.Rtf = strRtf
         mRTF.SelectionStart = 0
         If DontLock = False Then
@@ -125,28 +125,28 @@ Module Module1
         ColorColl.Add(0)
 
         Dim strRtf As String
-        Dim negam As Long
-        Dim UukkMM As Long
-        UukkMM = InStr(1, mRTF.Rtf, "{\colortbl", CompareMethod.Binary)
+        Dim tableEnd As Long
+        Dim index As Long
+        index = InStr(1, mRTF.Rtf, "{\colortbl", CompareMethod.Binary)
         ' Without a color table only the placeholder remains, so every lookup yields 0.
-        If UukkMM = 0 Then Exit Sub
+        If index = 0 Then Exit Sub
         ' The table ends at the first closing brace after its start.
-        negam = InStr(CInt(UukkMM), mRTF.Rtf, "}", CompareMethod.Binary)
-        If negam = 0 Then Exit Sub
-        strRtf = Mid$(mRTF.Rtf, UukkMM, negam - UukkMM + 1)
-        Dim tmpArr(), tmpArr2() As String
-        tmpArr = Split(strRtf, ";")
+        tableEnd = InStr(index, mRTF.Rtf, "}", CompareMethod.Binary)
+        If tableEnd = 0 Then Exit Sub
+        strRtf = Mid$(mRTF.Rtf, index, tableEnd - index + 1)
+        Dim entries(), parts() As String
+        entries = Split(strRtf, ";")
         ' Piece 0 is the header before the first ";" and the last piece is the closing brace, so
         ' both are skipped.
-        For UukkMM = 1 To UBound(tmpArr) - 1
-            If tmpArr(UukkMM) <> "" Then
-                If Left(tmpArr(UukkMM), 1) = "\" Then
-                    tmpArr(UukkMM) = Right(tmpArr(UukkMM), Len(tmpArr(UukkMM)) - 1)
+        For index = 1 To UBound(entries) - 1
+            If entries(index) <> "" Then
+                If Left(entries(index), 1) = "\" Then
+                    entries(index) = Right(entries(index), Len(entries(index)) - 1)
                 End If
-                tmpArr2 = Split(tmpArr(UukkMM), "\")
+                parts = Split(entries(index), "\")
                 ' Each entry reads like "red255\green0\blue0". Dropping the 3-, 5- and 4-letter
                 ' names leaves 255, 0 and 0.
-                ColorColl.Add(RGB(Val(Right(tmpArr2(0), Len(tmpArr2(0)) - 3)), Val(Right(tmpArr2(1), Len(tmpArr2(1)) - 5)), Val(Right(tmpArr2(2), Len(tmpArr2(2)) - 4))))
+                ColorColl.Add(RGB(Val(Right(parts(0), Len(parts(0)) - 3)), Val(Right(parts(1), Len(parts(1)) - 5)), Val(Right(parts(2), Len(parts(2)) - 4))))
             End If
         Next
     End Sub
@@ -155,9 +155,9 @@ Module Module1
     ''' then line by line back to it.
     ''' </summary>
     Public Sub SetScrollPos(ByVal mForm As Form, ByVal mRTF As RichTextBox, ByVal mPos As Long, Optional ByVal DontLock As Boolean = True)
-        Dim lngOldPos, varLine, iPos As Long
-        ' This is the line count; when the first visible line reaches it, scrolling stops.
-        lngOldPos = SendMessage(mRTF.Handle, EM_GETLINECOUNT, 0&, 0)
+        Dim lineCount, lastPos, iPos As Long
+        ' When the first visible line reaches the line count, scrolling stops.
+        lineCount = SendMessage(mRTF.Handle, EM_GETLINECOUNT, 0&, 0)
         iPos = SendMessage(mRTF.Handle, EM_GETFIRSTVISIBLELINE, 0&, 0)
         If mPos < iPos Then
             'scroll up page by page
@@ -165,7 +165,7 @@ Module Module1
                 ' wParam 2 and 3 scroll a page up or down; 0 and 1 scroll a single line.
                 SendMessage(mRTF.Handle, EM_SCROLL, &H2, 0)
                 iPos = SendMessage(mRTF.Handle, EM_GETFIRSTVISIBLELINE, 0&, 0)
-                If iPos = 0 Or iPos = lngOldPos Then Exit Do
+                If iPos = 0 Or iPos = lineCount Then Exit Do
             Loop
         Else
             'scroll down page by page
@@ -173,8 +173,8 @@ Module Module1
                 SendMessage(mRTF.Handle, EM_SCROLL, &H3, 0)
                 iPos = SendMessage(mRTF.Handle, EM_GETFIRSTVISIBLELINE, 0&, 0)
                 ' Stops once the view no longer moves, which happens at the end of the text.
-                If iPos = 0 Or iPos = lngOldPos Or varLine = iPos Then Exit Do
-                varLine = iPos
+                If iPos = 0 Or iPos = lineCount Or lastPos = iPos Then Exit Do
+                lastPos = iPos
             Loop
         End If
         'scroll line by line until position is found
@@ -185,11 +185,11 @@ Module Module1
                 SendMessage(mRTF.Handle, EM_SCROLL, &H1, 0)
             End If
             iPos = SendMessage(mRTF.Handle, EM_GETFIRSTVISIBLELINE, 0&, 0)
-            If iPos = 0 Or iPos = lngOldPos Or varLine = iPos Then
+            If iPos = 0 Or iPos = lineCount Or lastPos = iPos Then
                 If iPos = 0 Then SendMessage(mRTF.Handle, EM_SCROLL, &H0, 0)  'scroll up
                 Exit Do
             End If
-            varLine = iPos
+            lastPos = iPos
         Loop
         If DontLock = False Then
             LockWindowUpdate(0&)
@@ -201,7 +201,7 @@ Module Module1
     ''' table; that character keeps the color.
     ''' </summary>
     Public Sub fixcolortable(ByVal mForm As Form, ByVal mRTF As RichTextBox, ByVal mWord As String, ByVal mHighLightColor As Color, Optional ByVal HighlightAll As Boolean = False, Optional ByVal DontLock As Boolean = True)
-        Dim ColorTableCount As Long
+        Dim ColorTableIndex As Long
         Dim Backupcolor As Color
         Dim Backupposition As Long
         Dim BackupPosLine As Long
@@ -210,11 +210,11 @@ Module Module1
         Dim i, k As Long
         For i = 2 To ColorColl.Count
             If ColorColl.Item(i) = RGB(mHighLightColor.R, mHighLightColor.G, mHighLightColor.B) Then
-                ColorTableCount = i - 1
+                ColorTableIndex = i - 1
                 Exit For
             End If
         Next
-        If ColorTableCount = 0 Then
+        If ColorTableIndex = 0 Then
             'Select first occurance of word
             i = mRTF.Find(mWord, RichTextBoxFinds.None)
             If i < 0 Then
@@ -234,7 +234,7 @@ Module Module1
             'find the color number in the collection
             For i = 2 To ColorColl.Count
                 If ColorColl.Item(i) = RGB(mHighLightColor.R, mHighLightColor.G, mHighLightColor.B) Then
-                    ColorTableCount = i - 1
+                    ColorTableIndex = i - 1
                     Exit For
                 End If
             Next

@@ -28,15 +28,15 @@ Public NotInheritable Class SplashScreen
                     Dim WshShell As New WshShell
                     Dim Shortcut As IWshShortcut
                     ' Read Desktop Directory path 
-                    Dim PFolder As String = Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory)
-                    Shortcut = DirectCast(WshShell.CreateShortcut(PFolder & "\Quran Explorer.lnk"), IWshShortcut)
+                    Dim DesktopFolder As String = Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory)
+                    Shortcut = DirectCast(WshShell.CreateShortcut(DesktopFolder & "\Quran Explorer.lnk"), IWshShortcut)
                     Shortcut.TargetPath = Application.ExecutablePath
                     Shortcut.WorkingDirectory = Application.StartupPath
                     Shortcut.Save()
 
                     ' create shortcut for ALL program
-                    Dim pPFolder As String = Environment.GetFolderPath(Environment.SpecialFolder.Programs)
-                    Shortcut = DirectCast(WshShell.CreateShortcut(pPFolder & "\Quran Explorer.lnk"), IWshShortcut)
+                    Dim ProgramsFolder As String = Environment.GetFolderPath(Environment.SpecialFolder.Programs)
+                    Shortcut = DirectCast(WshShell.CreateShortcut(ProgramsFolder & "\Quran Explorer.lnk"), IWshShortcut)
                     Shortcut.TargetPath = Application.ExecutablePath
                     Shortcut.WorkingDirectory = Application.StartupPath
                     Shortcut.Save()

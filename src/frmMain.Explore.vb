@@ -141,7 +141,7 @@ Partial Public Class frmMain
 
 
                 RTFbox.Rtf = ""
-                rtf_val = ""
+                search_count = ""
 
                 ' 0 is a binary, case-sensitive compare and 1 is a text compare. The same values
                 ' go to Jet's instr in the query and to VB InStr when highlighting.
@@ -251,7 +251,7 @@ Partial Public Class frmMain
                 ' RecordCount gives a real count here because the recordset was opened with a
                 ' static cursor.
                 RTFbox.SelectedText = "Total Number of Verses: " & recset.RecordCount
-                rtf_val = recset.RecordCount
+                search_count = recset.RecordCount
                 RTFbox.SelectionBackColor = Color.White
                 RTFbox.SelectedText = Chr(13) + Chr(10) & Chr(13) + Chr(10)
 
@@ -262,7 +262,7 @@ Partial Public Class frmMain
 
                 ' Above 500 rows the user may skip rendering. The tree nodes are still added, so
                 ' verses stay reachable from the navigation pane.
-                If Val(rtf_val) > 500 Then
+                If Val(search_count) > 500 Then
 
                     If MsgBox("Search returned more than 500 verses. Click Yes to continue the normal way. Click No to list down Verse Numbers in the Navigation list (on the left side of the screen). Selecting the Verse Number from the navigatton pane displays the Verse.", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
                         rich_display = True
@@ -314,7 +314,7 @@ Partial Public Class frmMain
 
                 End If
                 ' The second prompt appears only when verses were actually rendered.
-                If Val(rtf_val) > 500 And rich_display = True Then
+                If Val(search_count) > 500 And rich_display = True Then
 
                     If MsgBox("Search returned more than 500 results. Word highlight would take time. Do you wish to continue with the highlight?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
 

@@ -99,13 +99,13 @@ Partial Public Class frmMain
 
     Sub ListDir(ByVal directory As String, ByVal fileType As String)
         Dim Files() As FileInfo
-        Dim XDS As New DirectoryInfo(directory)
-        Files = XDS.GetFiles(fileType)
+        Dim folder As New DirectoryInfo(directory)
+        Files = folder.GetFiles(fileType)
         'Now list the Filenames to listbox
-        For Each Infos As FileInfo In Files
+        For Each info As FileInfo In Files
             ' Items are appended without clearing the list, so a second call on the same folder
             ' lists every file twice.
-            Me.lstNumDiv.Items.Add(Infos.Name)
+            Me.lstNumDiv.Items.Add(info.Name)
         Next
     End Sub
 
@@ -278,19 +278,19 @@ Partial Public Class frmMain
     Private Sub FillSearchResult()
         Dim MyCollection As New AutoCompleteStringCollection()
 
-        Str = "select Words, Cnt from AppDistinctWords order by Words"
+        sqlStr = "select Words, Cnt from AppDistinctWords order by Words"
         ' A static cursor is used so that RecordCount holds the real row count; the loop relies on
         ' it and runs zero times on an empty table.
-        SqlCom.Open(Str, sqlCon, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
+        sqlRecset.Open(sqlStr, sqlCon, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
 
-        For I As Integer = 0 To SqlCom.RecordCount - 1
-            MyCollection.Add(CStr(SqlCom.Fields(0).Value & " (around " & SqlCom.Fields(1).Value & " occurrence)"))
-            SqlCom.MoveNext()
+        For I As Integer = 0 To sqlRecset.RecordCount - 1
+            MyCollection.Add(CStr(sqlRecset.Fields(0).Value & " (around " & sqlRecset.Fields(1).Value & " occurrence)"))
+            sqlRecset.MoveNext()
         Next
 
-        ' SqlCom is shared with AdvFillSearchResult, so it must be closed before the other query
+        ' sqlRecset is shared with AdvFillSearchResult, so it must be closed before the other query
         ' can open it.
-        SqlCom.Close()
+        sqlRecset.Close()
         Me.txtAppSearch.AutoCompleteMode = AutoCompleteMode.Suggest
         Me.txtAppSearch.AutoCompleteSource = AutoCompleteSource.CustomSource
         Me.txtAppSearch.AutoCompleteCustomSource = MyCollection
@@ -298,13 +298,13 @@ Partial Public Class frmMain
     End Sub
 
     Public Sub AdvFillSearchResult()
-        Str = "select Words, Cnt from DistinctWords order by Words"
-        SqlCom.Open(Str, sqlCon, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
-        For I As Integer = 0 To SqlCom.RecordCount - 1
-            LstQWords.Items.Add(SqlCom.Fields(0).Value & " (around " & SqlCom.Fields(1).Value & " occurrence)")
-            SqlCom.MoveNext()
+        sqlStr = "select Words, Cnt from DistinctWords order by Words"
+        sqlRecset.Open(sqlStr, sqlCon, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
+        For I As Integer = 0 To sqlRecset.RecordCount - 1
+            LstQWords.Items.Add(sqlRecset.Fields(0).Value & " (around " & sqlRecset.Fields(1).Value & " occurrence)")
+            sqlRecset.MoveNext()
         Next
-        SqlCom.Close()
+        sqlRecset.Close()
     End Sub
 
     Private Sub txtSuraBox_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtSuraBox.TextChanged

@@ -5,34 +5,34 @@ Imports Microsoft.Win32
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 
-    Sub seperatevals(ByVal txtSuraBox As String)
+    Sub seperatevals(ByVal reference As String)
         Dim i, j, temp_pos As Integer
-        Dim stxtSuraBox As String
+        Dim verseList As String
         Dim sur1, ver1, sur2, ver2 As Integer
 
         ' Cleared first so callers see an empty result when the reference does not parse.
         temp_rtf = ""
 
-        If InStr(txtSuraBox, ":") <> 0 Then
-            If InStr(txtSuraBox, "-") <> 0 Then
-                If CountCharacter(txtSuraBox, ":") = 2 Then
-                    temp_pos = InStr(txtSuraBox, ":")
+        If InStr(reference, ":") <> 0 Then
+            If InStr(reference, "-") <> 0 Then
+                If CountCharacter(reference, ":") = 2 Then
+                    temp_pos = InStr(reference, ":")
                     ' Val reads only the leading digits, so a length that runs past the number
                     ' still yields just the sura, e.g. "2:" gives 2.
-                    sur1 = Val(Mid(txtSuraBox, 1, temp_pos))
-                    j = InStr(txtSuraBox, "-")
-                    i = InStr(j + 1, txtSuraBox, ":")
+                    sur1 = Val(Mid(reference, 1, temp_pos))
+                    j = InStr(reference, "-")
+                    i = InStr(j + 1, reference, ":")
                     ' The length j reaches past the hyphen, but Val stops parsing at it.
-                    ver1 = Val(Mid(txtSuraBox, temp_pos + 1, j))
-                    sur2 = Val(Mid(txtSuraBox, j + 1, i))
-                    ver2 = Val(Mid(txtSuraBox, i + 1))
+                    ver1 = Val(Mid(reference, temp_pos + 1, j))
+                    sur2 = Val(Mid(reference, j + 1, i))
+                    ver2 = Val(Mid(reference, i + 1))
                 Else
-                    temp_pos = InStr(txtSuraBox, ":")
-                    sur1 = Val(Mid(txtSuraBox, 1, temp_pos))
-                    i = InStr(txtSuraBox, "-")
-                    ver1 = Val(Mid(txtSuraBox, temp_pos + 1, i))
+                    temp_pos = InStr(reference, ":")
+                    sur1 = Val(Mid(reference, 1, temp_pos))
+                    i = InStr(reference, "-")
+                    ver1 = Val(Mid(reference, temp_pos + 1, i))
                     sur2 = sur1
-                    ver2 = Val(Mid(txtSuraBox, i + 1))
+                    ver2 = Val(Mid(reference, i + 1))
                 End If
 
                 ' Val returns 0 for missing or non-numeric parts, so zero marks an unparsed field;
@@ -41,45 +41,45 @@ Partial Public Class frmMain
                     ' Each verse is encoded as sura*1000+verse so a range crossing suras is one
                     ' numeric comparison, e.g. 2:255-3:5 covers 2255 to 3005; this holds only
                     ' while verse numbers stay below 1000.
-                    SqlCom.Open("Select Sura,Verse,Words from AEVQSch where ((sura*1000)+verse) >= " & (sur1 * 1000) + ver1 & " and ((sura*1000)+verse) <= " & (sur2 * 1000) + ver2 & " order by sura, verse", sqlCon, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
-                    Do Until SqlCom.EOF
-                        temp_rtf = temp_rtf & SqlCom.Fields("Words").Value
+                    sqlRecset.Open("Select Sura,Verse,Words from AEVQSch where ((sura*1000)+verse) >= " & (sur1 * 1000) + ver1 & " and ((sura*1000)+verse) <= " & (sur2 * 1000) + ver2 & " order by sura, verse", sqlCon, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
+                    Do Until sqlRecset.EOF
+                        temp_rtf = temp_rtf & sqlRecset.Fields("Words").Value
                         temp_rtf = temp_rtf & vbCrLf
 
-                        SqlCom.MoveNext()
+                        sqlRecset.MoveNext()
                     Loop
-                    SqlCom.Close()
+                    sqlRecset.Close()
                 ElseIf sur1 <> 0 And ver1 <> 0 Then
-                    SqlCom.Open("Select Sura,Verse,Words from AEVQSch where sura = " & sur1 & " and verse = " & ver1 & " order by sura, verse", sqlCon, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
-                    If Not SqlCom.EOF Then temp_rtf = SqlCom.Fields("Words").Value
-                    SqlCom.Close()
+                    sqlRecset.Open("Select Sura,Verse,Words from AEVQSch where sura = " & sur1 & " and verse = " & ver1 & " order by sura, verse", sqlCon, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
+                    If Not sqlRecset.EOF Then temp_rtf = sqlRecset.Fields("Words").Value
+                    sqlRecset.Close()
                 End If
-            ElseIf InStr(txtSuraBox, ",") <> 0 Then
-                temp_pos = InStr(txtSuraBox, ":")
-                sur1 = Val(Mid(txtSuraBox, 1, temp_pos))
+            ElseIf InStr(reference, ",") <> 0 Then
+                temp_pos = InStr(reference, ":")
+                sur1 = Val(Mid(reference, 1, temp_pos))
                 ' A comma after the last verse, as in "2:1,3,", is dropped.
-                stxtSuraBox = Trim(Mid(txtSuraBox, temp_pos + 1)).Trim(","c)
+                verseList = Trim(Mid(reference, temp_pos + 1)).Trim(","c)
 
                 ' Only digits, whitespace and commas may pass, because the list goes into the IN
                 ' clause as typed, e.g. "2:1, 5,7".
-                If sur1 <> 0 And stxtSuraBox <> "" And Regex.IsMatch(stxtSuraBox, "^[\d\s,]+$") Then
-                    SqlCom.Open("Select Sura,Verse,Words from AEVQSch where sura = " & sur1 & " and verse in (" & stxtSuraBox & ") order by sura, verse", sqlCon, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
-                    Do Until SqlCom.EOF
-                        temp_rtf = temp_rtf & SqlCom.Fields("Words").Value
+                If sur1 <> 0 And verseList <> "" And Regex.IsMatch(verseList, "^[\d\s,]+$") Then
+                    sqlRecset.Open("Select Sura,Verse,Words from AEVQSch where sura = " & sur1 & " and verse in (" & verseList & ") order by sura, verse", sqlCon, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
+                    Do Until sqlRecset.EOF
+                        temp_rtf = temp_rtf & sqlRecset.Fields("Words").Value
                         temp_rtf = temp_rtf & vbCrLf
 
-                        SqlCom.MoveNext()
+                        sqlRecset.MoveNext()
                     Loop
-                    SqlCom.Close()
+                    sqlRecset.Close()
                 End If
             Else
-                sur1 = Val(Mid(txtSuraBox, 1, InStr(txtSuraBox, ":")))
-                ver1 = Val(Mid(txtSuraBox, InStr(txtSuraBox, ":") + 1))
+                sur1 = Val(Mid(reference, 1, InStr(reference, ":")))
+                ver1 = Val(Mid(reference, InStr(reference, ":") + 1))
 
                 If sur1 <> 0 And ver1 <> 0 Then
-                    SqlCom.Open("Select Sura,Verse,Words from AEVQSch where sura = " & sur1 & " and verse = " & ver1 & " order by sura, verse", sqlCon, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
-                    If Not SqlCom.EOF Then temp_rtf = SqlCom.Fields("Words").Value
-                    SqlCom.Close()
+                    sqlRecset.Open("Select Sura,Verse,Words from AEVQSch where sura = " & sur1 & " and verse = " & ver1 & " order by sura, verse", sqlCon, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
+                    If Not sqlRecset.EOF Then temp_rtf = sqlRecset.Fields("Words").Value
+                    sqlRecset.Close()
                 End If
             End If
         End If
@@ -183,21 +183,21 @@ stop_at_first_space:
     Sub doLookup(ByVal input As String)
         LstSuggest.Items.Clear()
 
-        Dim Cnt1, Cnt3 As Integer
-        Dim STR1 As String
+        Dim itemIndex, lastIndex As Integer
+        Dim entry As String
 
-        Cnt1 = 0
-        Do While Cnt1 < LstQWords.Items.Count
-            STR1 = LstQWords.Items.Item(Cnt1)
+        itemIndex = 0
+        Do While itemIndex < LstQWords.Items.Count
+            entry = LstQWords.Items.Item(itemIndex)
             ' The first pass tests item 0 directly; later passes test the item FindString just
             ' returned.
-            If STR1.StartsWith(input, System.StringComparison.CurrentCultureIgnoreCase) Then LstSuggest.Items.Add(STR1)
-            ' FindString searches after index Cnt1 and wraps to the top, so the loop ends once the
+            If entry.StartsWith(input, System.StringComparison.CurrentCultureIgnoreCase) Then LstSuggest.Items.Add(entry)
+            ' FindString searches after itemIndex and wraps to the top, so the loop ends once the
             ' returned index stops growing (wrap-around, or -1 for no match).
-            Cnt1 = LstQWords.FindString(input, Cnt1)
+            itemIndex = LstQWords.FindString(input, itemIndex)
 
-            If Cnt1 > Cnt3 Then
-                Cnt3 = Cnt1
+            If itemIndex > lastIndex Then
+                lastIndex = itemIndex
             Else
                 Exit Do
             End If
@@ -387,21 +387,21 @@ stop_at_first_space:
     End Sub
 
     ''' <summary>
-    ''' Shows Proclamation page p_var + 1; the buttons stop at the first page and at the last file.
+    ''' Shows Proclamation page proclamation_page + 1; the buttons stop at the first and the last page.
     ''' </summary>
     Sub ShowProclamation()
-        rtfProclamation.LoadFile(Application.StartupPath & "\Files\Proclamation\" & p_var + 1 & ".rtf")
-        btnPPre.Enabled = p_var > 0
-        btnPNext.Enabled = IO.File.Exists(Application.StartupPath & "\Files\Proclamation\" & p_var + 2 & ".rtf")
+        rtfProclamation.LoadFile(Application.StartupPath & "\Files\Proclamation\" & proclamation_page + 1 & ".rtf")
+        btnPPre.Enabled = proclamation_page > 0
+        btnPNext.Enabled = IO.File.Exists(Application.StartupPath & "\Files\Proclamation\" & proclamation_page + 2 & ".rtf")
     End Sub
 
     Private Sub btnPPre_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPPre.Click
-        p_var = p_var - 1
+        proclamation_page = proclamation_page - 1
         ShowProclamation()
     End Sub
 
     Private Sub btnPNext_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPNext.Click
-        p_var = p_var + 1
+        proclamation_page = proclamation_page + 1
         ShowProclamation()
     End Sub
 

@@ -105,7 +105,7 @@ Partial Public Class frmMain
     Private query_str As Object
     Private nw As frmNewWin
     Private temp_tree As TreeNode
-    Private rtf_val As String
+    Private search_count As String
     ''' <summary>
     ''' The form's controls belong to the UI thread. Code running on this thread must marshal
     ''' through Invoke or BeginInvoke before touching them.
@@ -113,7 +113,7 @@ Partial Public Class frmMain
     Private workerThread As Thread
     Private tmpRTF As RichTextBox = New RichTextBox()
     Private rich_display As Boolean
-    Private p_var As Integer
+    Private proclamation_page As Integer
     Private random_num As Integer
     Private tbl As String
     Private start As Integer = 0
@@ -128,8 +128,8 @@ Partial Public Class frmMain
     Private psTip As String
     Private ConStr As String
     Private sqlCon As ADODB.Connection = New ADODB.Connection()
-    Private Str As String
-    Private SqlCom As ADODB.Recordset = New ADODB.Recordset()
+    Private sqlStr As String
+    Private sqlRecset As ADODB.Recordset = New ADODB.Recordset()
     Private AppSearchText As String
     Private LstQWords As ListBox = New ListBox()
     Private SearchStr As String
