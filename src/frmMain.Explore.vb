@@ -34,7 +34,7 @@ Partial Public Class frmMain
                 lblsum.Text = ""
 
                 ' Two colons mean a range that can cross suras, as in "2:255-3:10".
-                If CountCharacter(txtSuraBox.Text, CChar(":")) = 2 Then
+                If CountCharacter(txtSuraBox.Text, ":"c) = 2 Then
 
 
                     startingverse = InStr(txtSuraBox.Text, ":")
@@ -53,14 +53,14 @@ Partial Public Class frmMain
                     ' ending sura.
                     endingsura = Val(Mid(txtSuraBox.Text, hyphen_loc + 1, second_colon))
                     endingverse = Val(Mid(txtSuraBox.Text, second_colon + 1))
-                ElseIf CountCharacter(txtSuraBox.Text, CChar(":")) = 1 And InStr(Trim(txtSuraBox.Text), "-") = Len(Trim(txtSuraBox.Text)) Then
+                ElseIf CountCharacter(txtSuraBox.Text, ":"c) = 1 And InStr(Trim(txtSuraBox.Text), "-") = Len(Trim(txtSuraBox.Text)) Then
                     startingverse = InStr(txtSuraBox.Text, ":")
                     sura_num = Val(Mid(txtSuraBox.Text, 1, startingverse))
                     hyphen_loc = InStr(txtSuraBox.Text, "-")
                     verse_num = Val(Mid(txtSuraBox.Text, startingverse + 1, hyphen_loc))
                     endingsura = sura_num
                     endingverse = verse_num
-                ElseIf CountCharacter(txtSuraBox.Text, CChar(":")) = 1 And InStr(Trim(txtSuraBox.Text), "-") < Len(Trim(txtSuraBox.Text)) Then
+                ElseIf CountCharacter(txtSuraBox.Text, ":"c) = 1 And InStr(Trim(txtSuraBox.Text), "-") < Len(Trim(txtSuraBox.Text)) Then
                     startingverse = InStr(txtSuraBox.Text, ":")
                     sura_num = Val(Mid(txtSuraBox.Text, 1, startingverse))
                     hyphen_loc = InStr(txtSuraBox.Text, "-")
@@ -95,7 +95,7 @@ Partial Public Class frmMain
                         ' SelectedRtf inserts at the caret. After the box is cleared the caret
                         ' stays at the end, so each verse is appended in query order.
                         RTFbox.SelectedRtf = temp_rtf
-                        RTFbox.SelectedText = Chr(13) + Chr(10)
+                        RTFbox.SelectedText = vbCrLf
                     End If
                     recset.MoveNext()
                 End While
@@ -143,12 +143,12 @@ Partial Public Class frmMain
                 RTFbox.Rtf = ""
                 search_count = ""
 
-                ' 0 is a binary, case-sensitive compare and 1 is a text compare. The same values
-                ' go to Jet's instr in the query and to VB InStr when highlighting.
+                ' A binary compare (0) is case-sensitive and a text compare (1) is not. The same
+                ' values go to Jet's instr in the query and to VB InStr when highlighting.
                 If chkCase.Checked Then
-                    case_Value = 0
+                    case_Value = CompareMethod.Binary
                 Else
-                    case_Value = 1
+                    case_Value = CompareMethod.Text
                 End If
 
 
@@ -253,7 +253,7 @@ Partial Public Class frmMain
                 RTFbox.SelectedText = "Total Number of Verses: " & recset.RecordCount
                 search_count = recset.RecordCount
                 RTFbox.SelectionBackColor = Color.White
-                RTFbox.SelectedText = Chr(13) + Chr(10) & Chr(13) + Chr(10)
+                RTFbox.SelectedText = vbCrLf & vbCrLf
 
                 RTFbox.SelectionAlignment = HorizontalAlignment.Left
                 sideview.SelectedNode = sideview.Nodes("Search")
@@ -287,14 +287,14 @@ Partial Public Class frmMain
 
                         RTFbox.SelectedRtf = temp_rtf
 
-                        RTFbox.SelectedText = Chr(13) + Chr(10)
+                        RTFbox.SelectedText = vbCrLf
                     End If
 
                     recset.MoveNext()
 
                 Loop
 
-                RTFbox.SelectedText = Chr(13) + Chr(10) & "Search Results are available for selection in the Navigation Pane (on the left side of the screen). Please select the Verse Number to display."
+                RTFbox.SelectedText = vbCrLf & "Search Results are available for selection in the Navigation Pane (on the left side of the screen). Please select the Verse Number to display."
                 sideview.Focus()
                 sideview.CollapseAll()
 
@@ -404,9 +404,9 @@ Partial Public Class frmMain
         RTFbox.SelectionStart = 0
 
         If y = True Then
-            case_Value = 0
+            case_Value = CompareMethod.Binary
         Else
-            case_Value = 1
+            case_Value = CompareMethod.Text
         End If
 
 

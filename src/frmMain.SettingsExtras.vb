@@ -128,11 +128,10 @@ Partial Public Class frmMain
         Dim K, N, N1 As Object
         Dim Repeat As Integer
         If rtfNum.Text = "" Then Exit Sub
-        Repeat = 6
-        ' The answer 6 is MsgBoxResult.Yes, so Repeat starts at 6 and short inputs go ahead
-        ' without asking.
+        Repeat = MsgBoxResult.Yes
+        ' Repeat starts at Yes, so short inputs go ahead without asking.
         If Len(rtfNum.Text) > 1000 Then Repeat = MsgBox("Since the Number of Digits is in Thousands, it may take a while to divide. Do you wish to continue?", MsgBoxStyle.YesNo)
-        If Repeat <> 6 Then Exit Sub
+        If Repeat <> MsgBoxResult.Yes Then Exit Sub
         NumDiv.Text = rtfNum.Text
         NumDiv.Text = Replace(NumDiv.Text, vbTab, "")
         NumDiv.Text = Replace(NumDiv.Text, vbCrLf, "")
@@ -224,9 +223,9 @@ Partial Public Class frmMain
             MsgBox("Please enter a valid number", MsgBoxStyle.Information)
             Exit Sub
         End If
-        Repeat = 6
+        Repeat = MsgBoxResult.Yes
         If Len(rtfNum.Text) > 1000 Then Repeat = MsgBox("Since the Number of Digits is in Thousands, it may take a while to divide. Do you wish to continue?", MsgBoxStyle.YesNo)
-        If Repeat <> 6 Then Exit Sub
+        If Repeat <> MsgBoxResult.Yes Then Exit Sub
         NumDiv.Text = rtfNum.Text
         NumDiv.Text = Replace(NumDiv.Text, vbTab, "")
         NumDiv.Text = Replace(NumDiv.Text, vbCrLf, "")
@@ -250,10 +249,10 @@ Partial Public Class frmMain
                 N1 = N1 + 1
                 K2 = Val(Mid(NumDiv.Text, N1, 1))
                 I = K1.ToString & K2.ToString
-                K = Val(I) / Val(Divisor)
+                K = Val(I) / Divisor
                 ' For divisors of 10 and up the remainder has several digits; joining it with the
                 ' next digit as text still gives remainder*10+digit.
-                N = Math.Round((K - Int(K)) * Val(Divisor))
+                N = Math.Round((K - Int(K)) * Divisor)
                 K = Int(K)
                 J = J & K.ToString
                 K1 = N
@@ -263,7 +262,7 @@ Partial Public Class frmMain
             rtfRes1.Text = "This number IS A multiple of " & Divisor & vbCrLf & "(" & Divisor & " x " & J & ")"
         Else : rtfRes1.Text = "This number is NOT A multiple of " & Divisor & ". The remainder comes to " & Math.Round(N, 0)
         End If
-        If Len(NumDiv.Text) Mod Val(Divisor) = 0 Then
+        If Len(NumDiv.Text) Mod Divisor = 0 Then
             rtfRes2.Text = "The no. of digits is " & Len(NumDiv.Text) & " which is a multiple of " & Divisor & " (" & Divisor & " x " & Len(NumDiv.Text) / Divisor & ")"
         Else : rtfRes2.Text = "The no. of digits is " & Len(NumDiv.Text) & " - NOT a multiple of " & Divisor & "."
         End If
@@ -284,7 +283,7 @@ Partial Public Class frmMain
         sqlRecset.Open(sqlStr, sqlCon, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
 
         For I As Integer = 0 To sqlRecset.RecordCount - 1
-            MyCollection.Add(CStr(sqlRecset.Fields(0).Value & " (around " & sqlRecset.Fields(1).Value & " occurrence)"))
+            MyCollection.Add(sqlRecset.Fields(0).Value & " (around " & sqlRecset.Fields(1).Value & " occurrence)")
             sqlRecset.MoveNext()
         Next
 

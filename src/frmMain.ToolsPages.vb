@@ -105,18 +105,18 @@ Partial Public Class frmMain
                     OldWord = Mid(Text, i, 1)
                     ' Scans left to a separator; reaching the first character returns Nothing, so
                     ' a word at the very start of the text is not reported.
-                    If OldWord = " " Or OldWord = vbCr Or i = 1 Or OldWord = Chr(10) Or OldWord = ";" Or OldWord = "." Then
+                    If OldWord = " " Or OldWord = vbCr Or i = 1 Or OldWord = vbLf Or OldWord = ";" Or OldWord = "." Then
                         If i = 1 Then Exit Function
                         ' After vbCr the word starts two characters on, past the CR LF pair, and after a
                         ' lone line feed one on; other separators stay in and are trimmed or stripped
                         ' by the caller.
-                        If OldWord = vbCr Then StartChar = i + 2 Else If OldWord = Chr(10) Then StartChar = i + 1 Else StartChar = i
+                        If OldWord = vbCr Then StartChar = i + 2 Else If OldWord = vbLf Then StartChar = i + 1 Else StartChar = i
                         Exit For
                     End If
                 Next
 
                 For i = CharIndex To StrLen
-                    If Mid(Text, i, 1) = " " Or Mid(Text, i, 1) = vbCr Or i = StrLen Or Mid(Text, i, 1) = Chr(10) Or Mid(Text, i, 1) = ";" Or Mid(Text, i, 1) = "." Then
+                    If Mid(Text, i, 1) = " " Or Mid(Text, i, 1) = vbCr Or i = StrLen Or Mid(Text, i, 1) = vbLf Or Mid(Text, i, 1) = ";" Or Mid(Text, i, 1) = "." Then
                         EndChar = i + 1
                         Exit For
                     End If
