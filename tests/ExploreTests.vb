@@ -1,6 +1,6 @@
 Imports QuranExplorer
 
-''' <summary>Jobs 2 to 10: the Explore Quran tab's box, tree and buttons.</summary>
+''' <summary>The Explore Quran tab's box, tree and buttons.</summary>
 Public Class ExploreTests
 
     <Test()>

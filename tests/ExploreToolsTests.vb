@@ -1,7 +1,7 @@
 Imports QuranExplorer
 Imports System.Diagnostics
 
-''' <summary>Jobs 11 to 18: suggestions, reading aloud, notes, bookmark, random verse, saving,
+''' <summary>Suggestions, reading aloud, notes, bookmark, random verse, saving,
 ''' tooltips and the display's menu.</summary>
 Public Class ExploreToolsTests
 

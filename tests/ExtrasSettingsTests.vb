@@ -1,7 +1,7 @@
 Imports System.Numerics
 Imports QuranExplorer
 
-''' <summary>Jobs 24 to 26: Concordance, Number Division and Settings.</summary>
+''' <summary>Concordance, Number Division and Settings.</summary>
 Public Class ExtrasSettingsTests
 
     <Test()>

@@ -1,6 +1,6 @@
 Imports QuranExplorer
 
-''' <summary>Jobs 19 to 23: the Proclamation, Glossary, Introduction, Tutorial, Appendices and
+''' <summary>The Proclamation, Glossary, Introduction, Tutorial, Appendices and
 ''' Index tabs.</summary>
 Public Class PagesTests
 

@@ -2,7 +2,7 @@ Imports QuranExplorer
 
 Public Class StartTests
 
-    ''' <summary>Job 1: the program as its start command runs it, through My.Application.</summary>
+    ''' <summary>The program as its start command runs it, through My.Application.</summary>
     <Test()>
     Public Sub StartShowsSplashThenMainWindowAndClosingItEnds()
         Dim app As New Global.QuranExplorer.My.MyApplication()
