@@ -29,7 +29,7 @@ Partial Public Class frmMain
         ElseIf InStr(txtSuraBox.Text, ":") Then
 
             If InStr(txtSuraBox.Text, "-") Then
-                Dim endingsura, startingverse, endingverse, hyphen_loc, second_colon As Integer
+                Dim endingsura, first_colon, endingverse, hyphen_loc, second_colon As Integer
                 lbloccurs.Text = ""
                 lblsum.Text = ""
 
@@ -37,34 +37,34 @@ Partial Public Class frmMain
                 If CountCharacter(txtSuraBox.Text, ":"c) = 2 Then
 
 
-                    startingverse = InStr(txtSuraBox.Text, ":")
+                    first_colon = InStr(txtSuraBox.Text, ":")
                     ' Val stops at the first character that is not a digit, so the colon and
                     ' anything after it never reach the number.
-                    sura_num = Val(Mid(txtSuraBox.Text, 1, startingverse))
+                    sura_num = Val(Mid(txtSuraBox.Text, 1, first_colon))
 
 
                     hyphen_loc = InStr(txtSuraBox.Text, "-")
                     second_colon = InStr(hyphen_loc + 1, txtSuraBox.Text, ":")
                     ' The length hyphen_loc can run past the hyphen, but Val stops at "-". For
                     ' "2:255-3:10", Mid(text, 3, 6) is "255-3:", which gives 255.
-                    verse_num = Val(Mid(txtSuraBox.Text, startingverse + 1, hyphen_loc))
+                    verse_num = Val(Mid(txtSuraBox.Text, first_colon + 1, hyphen_loc))
 
                     ' For "2:255-3:10", Mid(text, 7, 8) is "3:10", and Val gives 3, which is the
                     ' ending sura.
                     endingsura = Val(Mid(txtSuraBox.Text, hyphen_loc + 1, second_colon))
                     endingverse = Val(Mid(txtSuraBox.Text, second_colon + 1))
                 ElseIf CountCharacter(txtSuraBox.Text, ":"c) = 1 And InStr(Trim(txtSuraBox.Text), "-") = Len(Trim(txtSuraBox.Text)) Then
-                    startingverse = InStr(txtSuraBox.Text, ":")
-                    sura_num = Val(Mid(txtSuraBox.Text, 1, startingverse))
+                    first_colon = InStr(txtSuraBox.Text, ":")
+                    sura_num = Val(Mid(txtSuraBox.Text, 1, first_colon))
                     hyphen_loc = InStr(txtSuraBox.Text, "-")
-                    verse_num = Val(Mid(txtSuraBox.Text, startingverse + 1, hyphen_loc))
+                    verse_num = Val(Mid(txtSuraBox.Text, first_colon + 1, hyphen_loc))
                     endingsura = sura_num
                     endingverse = verse_num
                 ElseIf CountCharacter(txtSuraBox.Text, ":"c) = 1 And InStr(Trim(txtSuraBox.Text), "-") < Len(Trim(txtSuraBox.Text)) Then
-                    startingverse = InStr(txtSuraBox.Text, ":")
-                    sura_num = Val(Mid(txtSuraBox.Text, 1, startingverse))
+                    first_colon = InStr(txtSuraBox.Text, ":")
+                    sura_num = Val(Mid(txtSuraBox.Text, 1, first_colon))
                     hyphen_loc = InStr(txtSuraBox.Text, "-")
-                    verse_num = Val(Mid(txtSuraBox.Text, startingverse + 1, hyphen_loc))
+                    verse_num = Val(Mid(txtSuraBox.Text, first_colon + 1, hyphen_loc))
                     endingsura = sura_num
                     endingverse = Val(Mid(txtSuraBox.Text, hyphen_loc + 1))
                 End If

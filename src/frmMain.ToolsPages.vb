@@ -90,7 +90,7 @@ Partial Public Class frmMain
         ' failure leaves that value.
         On Error Resume Next
         Dim Pt As Point : Pt.X = X : Pt.Y = Y
-        Dim Text As String, OldWord As String
+        Dim Text As String, ThisChar As String
         Dim CharIndex As Integer, StrLen As Integer, i As Integer, EndChar As Integer, StartChar As Integer
 
         GetWordUnderMouse = Nothing
@@ -102,15 +102,15 @@ Partial Public Class frmMain
             CharIndex = Rtf.GetCharIndexFromPosition(Pt) + 1
             If CharIndex > 0 Then
                 For i = CharIndex To 1 Step -1
-                    OldWord = Mid(Text, i, 1)
+                    ThisChar = Mid(Text, i, 1)
                     ' Scans left to a separator; reaching the first character returns Nothing, so
                     ' a word at the very start of the text is not reported.
-                    If OldWord = " " Or OldWord = vbCr Or i = 1 Or OldWord = vbLf Or OldWord = ";" Or OldWord = "." Then
+                    If ThisChar = " " Or ThisChar = vbCr Or i = 1 Or ThisChar = vbLf Or ThisChar = ";" Or ThisChar = "." Then
                         If i = 1 Then Exit Function
                         ' After vbCr the word starts two characters on, past the CR LF pair, and after a
                         ' lone line feed one on; other separators stay in and are trimmed or stripped
                         ' by the caller.
-                        If OldWord = vbCr Then StartChar = i + 2 Else If OldWord = vbLf Then StartChar = i + 1 Else StartChar = i
+                        If ThisChar = vbCr Then StartChar = i + 2 Else If ThisChar = vbLf Then StartChar = i + 1 Else StartChar = i
                         Exit For
                     End If
                 Next
